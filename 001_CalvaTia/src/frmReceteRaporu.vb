@@ -1,0 +1,177 @@
+Imports System.Environment
+Imports System.Data.SqlServerCe
+
+Public Class frmReceteRaporu
+    Dim myAdapter As New SqlCeDataAdapter("", sConBag)
+    Dim cbBuilder As SqlCeCommandBuilder
+    ''' <summary>
+    ''' Stays True until PrepareDatas has run, so that resetting the filter combos to SelectedIndex
+    ''' -1 does not fire a query for each one.
+    ''' </summary>
+    Dim blnLoadMode As Boolean = True
+
+    Private Sub frmReceteRaporu_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+        Select Case e.KeyCode
+            Case Keys.Escape
+                Me.Close()
+            Case Keys.F2
+                'Üretici Listesi formundan şablon tekrar çağırılıyor.
+                frmUreticiListesi.strKaynak = Me.Name
+                frmUreticiListesi.ShowDialog()
+            Case Keys.F4
+                If tblGecmis.Rows.Count = 0 Then Exit Sub
+                If MsgBox("Bu reçeteyi silmek istediğinize emin misiniz?", MsgBoxStyle.Information Or MsgBoxStyle.YesNo, "Silme Onay") = MsgBoxResult.No Then Exit Sub
+                ' Child rows in tblReceteAlt are deleted first by ReceteUstID. Removing the grid
+                ' row then marks the bound DataRow as deleted, and Update sends the parent delete
+                ' through the builder's delete command.
+                Dim obj As New SqlCeCommand("Delete from tblReceteAlt Where ReceteUstID =@ReceteUstID", sConBag)
+                obj.Parameters.AddWithValue("@ReceteUstID", dgGecmis("cReceteUstID", dgGecmis.CurrentRow.Index).Value)
+                obj.ExecuteNonQuery()
+                dgGecmis.Rows.Remove(dgGecmis.CurrentRow)
+                myAdapter.Update(tblGecmis)
+            Case Keys.F5
+                If tblGecmis.Rows.Count = 0 Then Exit Sub
+                If MsgBox("Bu bilgileri kaydetmek istediğinize emin misiniz?", MsgBoxStyle.Information Or MsgBoxStyle.YesNo, "Kayıt Onay") = MsgBoxResult.No Then Exit Sub
+                ' Validate and EndEdit push a pending cell edit into the DataRow, so Update sees
+                ' it as modified.
+                Validate()
+                dgGecmis.EndEdit()
+                myAdapter.Update(tblGecmis)
+            Case Keys.F8
+                If tblGecmis.Rows.Count = 0 Then Exit Sub
+                If MsgBox("Bu reçeteyi yeniden yazdırmak istediğinize emin misiniz?", MsgBoxStyle.Information Or MsgBoxStyle.YesNo, "Reçete Yazdır") = MsgBoxResult.No Then Exit Sub
+                mdlPrintings.ReceteYazdir(dgGecmis("cReceteUstID", dgGecmis.CurrentRow.Index).Value)
+            Case Keys.F9
+                MsgBox("Yapım aşamasında!", MsgBoxStyle.Information)
+        End Select
+    End Sub
+
+    Private Sub frmReceteRaporu_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+        PrepareDatas()
+        ' The order matters: the lists are filled while loading is still flagged, then the flag is
+        ' cleared and SuckDatas runs one full unfiltered load.
+        blnLoadMode = False
+        SuckDatas()
+    End Sub
+    Private Sub SuckDatas()
+        If blnLoadMode Then Exit Sub
+        myAdapter.SelectCommand.CommandText = "Select * from tblUretici "
+        tblUretici.Clear()
+        myAdapter.Fill(tblUretici)
+        ' The adapter's SelectCommand is shared by every fill, so earlier filter parameters are
+        ' dropped before new ones are added.
+        myAdapter.SelectCommand.Parameters.Clear()
+        ' The fixed ReceteUstID>0 condition lets each filter append "X And ". The last four
+        ' characters, "And ", are trimmed off below. With no filter the query ends at
+        ' "ReceteUstID>0 ".
+        Dim strSQL As String = "Select UreticiNo,tblReceteUst.ReceteUstID,tblReceteUst.Tarih, IlceID, tblReceteUst.MahalleKoy, tblReceteUst.Bitki, tblReceteUst.Hastalik,tblReceteUst.Aciklama FROM tblReceteUst Where tblReceteUst.ReceteUstID>0 And "
+
+        If txtUreticiNo.Text <> "" Then
+            strSQL &= "tblReceteUst.UreticiNo=@UreticiNo And "
+            myAdapter.SelectCommand.Parameters.AddWithValue("@UreticiNo", txtUreticiNo.Text)
+        End If
+        If cbBitki.SelectedText <> "" Then
+            strSQL &= "tblReceteUst.Bitki=@Bitki And "
+            myAdapter.SelectCommand.Parameters.AddWithValue("@Bitki", cbBitki.Text)
+        End If
+        If cbHastalik.SelectedText <> "" Then
+            strSQL &= "tblReceteUst.Hastalik=@Hastalik And "
+            myAdapter.SelectCommand.Parameters.AddWithValue("@Hastalik", cbHastalik.Text)
+        End If
+        If cbMevki.SelectedText <> "" Then
+            strSQL &= "tblReceteUst.Mevki=@Mevki And "
+            myAdapter.SelectCommand.Parameters.AddWithValue("@Mevki", cbMevki.Text)
+        End If
+        If cbIlce.SelectedText <> "" Then
+            strSQL &= "tblReceteUst.IlceID=@IlceID And "
+            myAdapter.SelectCommand.Parameters.AddWithValue("@IlceID", cbIlce.SelectedText)
+        End If
+        If dtTarih1.Checked Then
+            strSQL &= "tblReceteUst.tarih>=@Tarih1 And "
+            myAdapter.SelectCommand.Parameters.Add("@Tarih1", SqlDbType.DateTime)
+            myAdapter.SelectCommand.Parameters("@Tarih1").Value = dtTarih1.Value
+        End If
+        If dtTarih2.Checked Then
+            strSQL &= "tblReceteUst.tarih<=@Tarih2 And "
+            myAdapter.SelectCommand.Parameters.Add("@Tarih2", SqlDbType.DateTime)
+            myAdapter.SelectCommand.Parameters("@Tarih2").Value = dtTarih2.Value
+        End If
+        If strSQL.EndsWith("And ") Then strSQL = (strSQL.Substring(0, strSQL.Length - 4))
+
+        myAdapter.SelectCommand.CommandText = strSQL
+        tblGecmis.Clear()
+        myAdapter.Fill(tblGecmis)
+        ' The builder is recreated after each fill because the select text changes. It builds
+        ' UPDATE and DELETE from that select, and ReceteUstID in the column list gives it the key.
+        cbBuilder = New SqlCeCommandBuilder(myAdapter)
+        myAdapter.UpdateCommand = cbBuilder.GetUpdateCommand
+        myAdapter.DeleteCommand = cbBuilder.GetDeleteCommand
+    End Sub
+
+    Private Sub PrepareDatas()
+        myAdapter.SelectCommand.CommandText = "Select Bitki from tblReceteUst Group by Bitki Order by Bitki"
+        If dsRecete.Tables.Contains("tblBitki") Then dsRecete.Tables("tblBitki").Clear()
+        myAdapter.Fill(dsRecete, "tblBitki")
+        cbBitki.DataSource = dsRecete.Tables("tblBitki")
+        cbBitki.DisplayMember = "Bitki"
+        cbBitki.SelectedIndex = -1
+        myAdapter.SelectCommand.CommandText = "Select Hastalik from tblReceteUst Group by Hastalik Order by Hastalik"
+        If dsRecete.Tables.Contains("tblHastalik") Then dsRecete.Tables("tblHastalik").Clear()
+        myAdapter.Fill(dsRecete, "tblHastalik")
+        cbHastalik.DataSource = dsRecete.Tables("tblHastalik")
+        cbHastalik.DisplayMember = "Hastalik"
+        cbHastalik.SelectedIndex = -1
+        myAdapter.SelectCommand.CommandText = "Select MahalleKoy from tblReceteUst Group by MahalleKoy Order by MahalleKoy"
+        If dsRecete.Tables.Contains("tblMahalleKoy") Then dsRecete.Tables("tblMahalleKoy").Clear()
+        myAdapter.Fill(dsRecete, "tblMahalleKoy")
+        cbMevki.DataSource = dsRecete.Tables("tblMahalleKoy")
+        cbMevki.DisplayMember = "MahalleKoy"
+        cbMevki.SelectedIndex = -1
+        ' Only districts used by at least one prescription are listed, in IlceID order.
+        myAdapter.SelectCommand.CommandText = "Select TBLIlce.Ilce from tblIlce inner join tblReceteUst on tblIlce.IlceID=tblReceteUst.IlceID  " & _
+                                                                                                        "Group by tblReceteUst.IlceID,TBLIlce.Ilce Order by tblReceteUst.IlceID"
+        tblIlce.Clear()
+        myAdapter.Fill(tblIlce)
+        cbIlce.SelectedIndex = -1
+        'Artık kayıtlı olmayan üreticiler ait olduğu tüm raporu siliniyor.
+        Dim obj As New SqlCeCommand("Delete from tblReceteUst Where  UreticiNo not in (Select UreticiNo from tblUretici)", sConBag)
+        obj.ExecuteNonQuery()
+        obj.CommandText = "Delete from tblReceteUst Where  UreticiNo not in (Select UreticiNo from tblUretici)"
+        obj.ExecuteNonQuery()
+    End Sub
+    Private Sub btnAra_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAra.Click
+        ' Goes through the F2 key path so the search opens the same way as from the keyboard.
+        SendKeys.Send("{F2}")
+    End Sub
+
+    Public Sub New()
+        InitializeComponent()
+        mdlBindControlsToAdress.BindControlsToAdress(gbUretici)
+    End Sub
+
+    Private Sub tsBar_ItemClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles tsBar.ItemClicked
+        ' Each toolbar button's Tag holds a SendKeys string. With KeyPreview on, every action runs
+        ' through frmReceteRaporu_KeyDown, so a new button needs both a Tag and a matching Case.
+        SendKeys.Send(e.ClickedItem.Tag)
+    End Sub
+    Private Sub MySelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbBitki.SelectedIndexChanged, cbMevki.SelectedIndexChanged, cbIlce.SelectedIndexChanged, cbHastalik.SelectedIndexChanged
+        SuckDatas()
+    End Sub
+    Private Sub My_ValueChanged(ByVal sender As Object, ByVal e As EventArgs) Handles dtTarih1.ValueChanged, dtTarih2.ValueChanged
+        SuckDatas()
+    End Sub
+
+    Private Sub txtUreticiNo_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtUreticiNo.TextChanged
+        SuckDatas()
+    End Sub
+
+    Private Sub dgGecmis_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgGecmis.CellContentClick
+        If tblGecmis.Rows.Count = 0 Then Exit Sub
+
+        ' Only the link column opens details. The hidden cReceteUstID cell supplies the id.
+        If dgGecmis.Columns(e.ColumnIndex).Name = "cDetay" Then
+            frmReceteDetay.intReceteUstID = dgGecmis("cReceteUstID", dgGecmis.CurrentRow.Index).Value
+            frmReceteDetay.ShowDialog()
+        End If
+    End Sub
+End Class
