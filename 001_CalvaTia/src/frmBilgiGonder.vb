@@ -168,24 +168,6 @@ Public Class frmBilgiGonder
 
     End Sub
 
-    ''' <summary>
-    ''' returns True if input email address is in a valid email address format. does not actually 
-    ''' check that such an email address actually exists!
-    ''' </summary>
-    ''' 
-    Function EmailAddressCheck(ByVal emailAddress As String) As Boolean
-
-        Dim pattern As String = _
-            "^[a-zA-Z][\w\.-]*[a-zA-Z0-9]@[a-zA-Z0-9][\w\.-]*[a-zA-Z0-9]\.[a-zA-Z][a-zA-Z\.]*[a-zA-Z]$"
-        Dim emailAddressMatch As System.Text.RegularExpressions.Match = _
-            System.Text.RegularExpressions.Regex.Match(emailAddress, pattern)
-        If emailAddressMatch.Success Then
-            EmailAddressCheck = True
-        Else
-            EmailAddressCheck = False
-        End If
-
-    End Function
 
 
     Private Sub frmBilgiGonder_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -375,8 +375,8 @@ Partial Class frmIlarcAra
         'bsMuadil
         '
         Me.bsMuadil.AllowNew = False
-        Me.bsMuadil.DataMember = "tblMuadil"
         Me.bsMuadil.DataSource = Me.dsIlac
+        Me.bsMuadil.DataMember = "tblMuadil"
         '
         'dsIlac
         '

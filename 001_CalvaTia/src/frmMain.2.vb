@@ -68,39 +68,39 @@ Partial Public Class frmMain
         myAdapter.SelectCommand.CommandText = "Select Bitki from tblRuhsat Group by Bitki Order by Bitki"
         myAdapter.Fill(tblBitki)
         ' Clears the selection, so the tab opens with no crop filter chosen.
-        cbBitkiTuru.SelectedIndex = -1
+        cbBitkiTuru.Text = ""
 
         myAdapter2.SelectCommand.CommandText = "Select Bitki from tblRuhsat Group by Bitki Order by Bitki"
         myAdapter2.Fill(tblBitki2)
-        cbBitkiTuru2.SelectedIndex = -1
+        cbBitkiTuru2.Text = ""
 
         frmSplash.lblStatus.Text = "Bitkilerde Hastalıklar Okunuyor.."
         System.Windows.Forms.Application.DoEvents()
         myAdapter.SelectCommand.CommandText = "SELECT Bitki, Hastalik, Bitki + ' ' + Hastalik AS HastalikBilgi FROM tblRuhsat  GROUP BY Bitki,Hastalik  ORDER BY Bitki, Hastalik "
         myAdapter.Fill(tblZararli)
-        cbBitkiTuru.SelectedIndex = -1
+        cbBitkiTuru.Text = ""
 
         frmSplash.lblStatus.Text = "Üretici Firmalar Okunuyor.."
         System.Windows.Forms.Application.DoEvents()
         myAdapter.SelectCommand.CommandText = "Select FirmaID,Firma from tblFirma Order by Firma"
         myAdapter.Fill(tblFirma)
         Application.DoEvents()
-        cbFirma.SelectedIndex = -1
+        cbFirma.Text = ""
 
         myAdapter2.SelectCommand.CommandText = "Select FirmaID,Firma from tblFirma Order by Firma"
         myAdapter2.Fill(tblFirma2)
-        cbFirma2.SelectedIndex = -1
+        cbFirma2.Text = ""
 
         frmSplash.lblStatus.Text = "İlaç Grupları Okunuyor.."
         System.Windows.Forms.Application.DoEvents()
         myAdapter.SelectCommand.CommandText = "Select GrubuID, Grubu from tblGrubu Order by Grubu"
         myAdapter.Fill(tblGrubu)
         Application.DoEvents()
-        cbGrubu.SelectedIndex = -1
+        cbGrubu.Text = ""
 
         myAdapter2.SelectCommand.CommandText = "Select GrubuID, Grubu from tblGrubu Order by Grubu"
         myAdapter2.Fill(tblGrubu2)
-        cbGrubu2.SelectedIndex = -1
+        cbGrubu2.Text = ""
 
 
         blnLoadMode = False
@@ -137,7 +137,7 @@ Partial Public Class frmMain
             cbMaddeMiktari.DataSource = dt
             cbMaddeMiktari.DisplayMember = "MaddeMiktari"
             ' Nothing is preselected, so no amount filter applies until the user picks one.
-            cbMaddeMiktari.SelectedIndex = -1
+            cbMaddeMiktari.Text = ""
 
             Cursor.Current = Cursors.Default
         Catch ex As Exception
@@ -160,7 +160,7 @@ Partial Public Class frmMain
 
             cbMaddeMiktari2.DataSource = dt
             cbMaddeMiktari2.DisplayMember = "MaddeMiktari"
-            cbMaddeMiktari2.SelectedIndex = -1
+            cbMaddeMiktari2.Text = ""
 
             Cursor.Current = Cursors.Default
         Catch ex As Exception

@@ -145,7 +145,7 @@ Partial Public Class frmMain
         Me.tssDatabase.Text = "D." & oCmd.ExecuteScalar.ToString
 
         Dim CurrentVersion As System.Version = My.Application.Info.Version
-        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\CalvaTia", "Version", CurrentVersion.Revision, RegistryValueKind.String)
+        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\CalvaTia", "Version", CurrentVersion.Revision.ToString, RegistryValueKind.String)
 
         Me.tssVersion.Text = String.Format("Versiyon {0}", My.Application.Info.Version.ToString)
 
@@ -202,6 +202,9 @@ Partial Public Class frmMain
             My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\CalvaTia", "LastUpdate", Now)
             If frmSetup.ShowDialog = Windows.Forms.DialogResult.Yes Then updateProgram()
         End If
+
+        ' The web membership invitation comes once the start-up work is done.
+        Me.tmrWebUyelik.Enabled = True
 
     End Sub
 

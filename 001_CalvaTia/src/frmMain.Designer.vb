@@ -651,8 +651,8 @@ Partial Class frmMain
         'bsIlac
         '
         Me.bsIlac.AllowNew = False
-        Me.bsIlac.DataMember = "tblIlac"
         Me.bsIlac.DataSource = Me.dsIlac
+        Me.bsIlac.DataMember = "tblIlac"
         '
         'dsIlac
         '
@@ -824,8 +824,8 @@ Partial Class frmMain
         '
         Me.cbGrubu.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.cbGrubu.DataSource = Me.dsIlac
-        Me.cbGrubu.DisplayMember = "tblGrubu.Grubu"
+        Me.cbGrubu.DataSource = Me.tblGrubu
+        Me.cbGrubu.DisplayMember = "Grubu"
         Me.cbGrubu.DropDownWidth = 200
         Me.cbGrubu.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(162, Byte))
         Me.cbGrubu.FormattingEnabled = True
@@ -834,7 +834,7 @@ Partial Class frmMain
         Me.cbGrubu.Name = "cbGrubu"
         Me.cbGrubu.Size = New System.Drawing.Size(129, 22)
         Me.cbGrubu.TabIndex = 12
-        Me.cbGrubu.ValueMember = "tblGrubu.GrubuID"
+        Me.cbGrubu.ValueMember = "GrubuID"
         '
         'Label5
         '
@@ -850,8 +850,8 @@ Partial Class frmMain
         '
         Me.cbBitkiTuru.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.cbBitkiTuru.DataSource = Me.dsIlac
-        Me.cbBitkiTuru.DisplayMember = "tblBitki.Bitki"
+        Me.cbBitkiTuru.DataSource = Me.tblBitki
+        Me.cbBitkiTuru.DisplayMember = "Bitki"
         Me.cbBitkiTuru.DropDownWidth = 250
         Me.cbBitkiTuru.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(162, Byte))
         Me.cbBitkiTuru.FormattingEnabled = True
@@ -860,7 +860,7 @@ Partial Class frmMain
         Me.cbBitkiTuru.Name = "cbBitkiTuru"
         Me.cbBitkiTuru.Size = New System.Drawing.Size(130, 22)
         Me.cbBitkiTuru.TabIndex = 8
-        Me.cbBitkiTuru.ValueMember = "tblBitki.BitkiID"
+        Me.cbBitkiTuru.ValueMember = "BitkiID"
         '
         'Label4
         '
@@ -896,8 +896,8 @@ Partial Class frmMain
         '
         Me.cbFirma.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.cbFirma.DataSource = Me.dsIlac
-        Me.cbFirma.DisplayMember = "tblFirma.Firma"
+        Me.cbFirma.DataSource = Me.tblFirma
+        Me.cbFirma.DisplayMember = "Firma"
         Me.cbFirma.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(162, Byte))
         Me.cbFirma.FormattingEnabled = True
         Me.cbFirma.Location = New System.Drawing.Point(70, 113)
@@ -905,7 +905,7 @@ Partial Class frmMain
         Me.cbFirma.Name = "cbFirma"
         Me.cbFirma.Size = New System.Drawing.Size(130, 22)
         Me.cbFirma.TabIndex = 10
-        Me.cbFirma.ValueMember = "tblFirma.FirmaID"
+        Me.cbFirma.ValueMember = "FirmaID"
         '
         'Label2
         '
@@ -1133,15 +1133,15 @@ Partial Class frmMain
         'bsZararli
         '
         Me.bsZararli.AllowNew = False
-        Me.bsZararli.DataMember = "tblZararli"
         Me.bsZararli.DataSource = Me.dsIlac
+        Me.bsZararli.DataMember = "tblZararli"
         '
         'cbGrubu2
         '
         Me.cbGrubu2.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.cbGrubu2.DataSource = Me.dsListe
-        Me.cbGrubu2.DisplayMember = "tblGrubu2.Grubu"
+        Me.cbGrubu2.DataSource = Me.tblGrubu2
+        Me.cbGrubu2.DisplayMember = "Grubu"
         Me.cbGrubu2.DropDownWidth = 200
         Me.cbGrubu2.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(162, Byte))
         Me.cbGrubu2.FormattingEnabled = True
@@ -1150,7 +1150,7 @@ Partial Class frmMain
         Me.cbGrubu2.Name = "cbGrubu2"
         Me.cbGrubu2.Size = New System.Drawing.Size(127, 22)
         Me.cbGrubu2.TabIndex = 12
-        Me.cbGrubu2.ValueMember = "tblGrubu2.GrubuID"
+        Me.cbGrubu2.ValueMember = "GrubuID"
         '
         'dsListe
         '
@@ -1213,8 +1213,8 @@ Partial Class frmMain
         '
         Me.cbBitkiTuru2.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.cbBitkiTuru2.DataSource = Me.dsListe
-        Me.cbBitkiTuru2.DisplayMember = "tblBitki2.Bitki"
+        Me.cbBitkiTuru2.DataSource = Me.tblBitki2
+        Me.cbBitkiTuru2.DisplayMember = "Bitki"
         Me.cbBitkiTuru2.DropDownWidth = 250
         Me.cbBitkiTuru2.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(162, Byte))
         Me.cbBitkiTuru2.FormattingEnabled = True
@@ -1223,7 +1223,7 @@ Partial Class frmMain
         Me.cbBitkiTuru2.Name = "cbBitkiTuru2"
         Me.cbBitkiTuru2.Size = New System.Drawing.Size(127, 22)
         Me.cbBitkiTuru2.TabIndex = 3
-        Me.cbBitkiTuru2.ValueMember = "tblBitki2.BitkiID"
+        Me.cbBitkiTuru2.ValueMember = "BitkiID"
         '
         'Label9
         '
@@ -1239,8 +1239,8 @@ Partial Class frmMain
         '
         Me.cbFirma2.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.cbFirma2.DataSource = Me.dsListe
-        Me.cbFirma2.DisplayMember = "tblFirma2.Firma"
+        Me.cbFirma2.DataSource = Me.tblFirma2
+        Me.cbFirma2.DisplayMember = "Firma"
         Me.cbFirma2.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(162, Byte))
         Me.cbFirma2.FormattingEnabled = True
         Me.cbFirma2.Location = New System.Drawing.Point(72, 113)
@@ -1248,7 +1248,7 @@ Partial Class frmMain
         Me.cbFirma2.Name = "cbFirma2"
         Me.cbFirma2.Size = New System.Drawing.Size(127, 22)
         Me.cbFirma2.TabIndex = 10
-        Me.cbFirma2.ValueMember = "tblFirma2.FirmaID"
+        Me.cbFirma2.ValueMember = "FirmaID"
         '
         'Label11
         '

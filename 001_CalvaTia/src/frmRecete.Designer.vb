@@ -247,8 +247,8 @@ Partial Class frmRecete
         'bsReceteAlt
         '
         Me.bsReceteAlt.AllowNew = False
-        Me.bsReceteAlt.DataMember = "tblReceteAlt"
         Me.bsReceteAlt.DataSource = Me.dsRecete
+        Me.bsReceteAlt.DataMember = "tblReceteAlt"
         '
         'tsBar
         '
@@ -313,8 +313,8 @@ Partial Class frmRecete
         'bsReceteUst
         '
         Me.bsReceteUst.AllowNew = False
-        Me.bsReceteUst.DataMember = "tblReceteUst"
         Me.bsReceteUst.DataSource = Me.dsRecete
+        Me.bsReceteUst.DataMember = "tblReceteUst"
         '
         'gbUretici
         '

@@ -270,8 +270,8 @@ Partial Class frmReceteDetay
         'bsRecete
         '
         Me.bsRecete.AllowNew = False
-        Me.bsRecete.DataMember = "tblRecete"
         Me.bsRecete.DataSource = Me.dsRecete
+        Me.bsRecete.DataMember = "tblRecete"
         '
         'ssStript
         '

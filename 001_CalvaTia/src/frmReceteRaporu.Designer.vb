@@ -172,8 +172,8 @@ Partial Class frmReceteRaporu
         'bsGecmis
         '
         Me.bsGecmis.AllowNew = False
-        Me.bsGecmis.DataMember = "tblGecmis"
         Me.bsGecmis.DataSource = Me.dsRecete
+        Me.bsGecmis.DataMember = "tblGecmis"
         '
         'dgGecmis
         '

@@ -327,8 +327,8 @@ Partial Class frmZararliAra
         'bsIlac
         '
         Me.bsIlac.AllowNew = False
-        Me.bsIlac.DataMember = "tblIlac"
         Me.bsIlac.DataSource = Me.dsIlac
+        Me.bsIlac.DataMember = "tblIlac"
         '
         'dsIlac
         '
@@ -507,8 +507,8 @@ Partial Class frmZararliAra
         'bsResim
         '
         Me.bsResim.AllowNew = False
-        Me.bsResim.DataMember = "tblResim"
         Me.bsResim.DataSource = Me.dsIlac
+        Me.bsResim.DataMember = "tblResim"
         '
         'BindingNavigatorCountItem
         '

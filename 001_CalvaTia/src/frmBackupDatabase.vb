@@ -1,0 +1,3 @@
+Public Class frmBackupDatabase
+    Inherits System.Windows.Forms.Form
+End Class

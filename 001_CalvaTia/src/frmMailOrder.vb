@@ -1,0 +1,3 @@
+Public Class frmMailOrder
+    Inherits System.Windows.Forms.Form
+End Class

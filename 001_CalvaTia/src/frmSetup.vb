@@ -1,0 +1,3 @@
+Public Class frmSetup
+    Inherits System.Windows.Forms.Form
+End Class

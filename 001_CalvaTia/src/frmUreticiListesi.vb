@@ -1,0 +1,4 @@
+Public Class frmUreticiListesi
+    Inherits System.Windows.Forms.Form
+    Friend strKaynak As String
+End Class

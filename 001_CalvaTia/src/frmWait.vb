@@ -1,0 +1,3 @@
+Public Class frmWait
+
+End Class

@@ -1,0 +1,3 @@
+Public Class frmWebRegister
+    Inherits System.Windows.Forms.Form
+End Class
