@@ -30,7 +30,7 @@ Public Class SqlCeEngine
     End Function
 
     ''' <summary>
-    ''' Rebuilds the indexes and the file; a destination connection string is not supported.
+    ''' Rebuilds the indexes and the file in place.
     ''' </summary>
     Public Sub Repair(ByVal destConnectionString As String, ByVal options As RepairOption)
         Run("REINDEX")

@@ -1,0 +1,111 @@
+''' <summary>
+''' The main program's start-up and closing, through frmMain as the program shows it.
+''' </summary>
+Public Class StartupTests
+
+    Public Sub New()
+        ResetRegistry()
+        ResetDatabase()
+        ' The daily update question and the membership invitation have their own tests.
+        My.Computer.Registry.SetValue(ProgramKey, "LastUpdate", Now)
+        My.Computer.Registry.SetValue(ProgramKey, "WebRegisterOK", True)
+        If Directory.Exists(Path.Combine(Folder, "Images")) Then Directory.Delete(Path.Combine(Folder, "Images"), True)
+    End Sub
+
+    ''' <summary>
+    ''' Shows the main form and waits until tmrInitalize has done the start-up work.
+    ''' </summary>
+    Private Function StartMain() As CalvaTia.frmMain
+        Dim main As CalvaTia.frmMain = CalvaTia.My.MyProject.Forms.frmMain
+        main.Show()
+        PumpUntil(Function() main.tmrWebUyelik.Enabled)
+        Return main
+    End Function
+
+    Private Shared Function StatusText(ByVal main As CalvaTia.frmMain, ByVal name As String) As String
+        Return main.ssMain.Items(name).Text
+    End Function
+
+    <Fact>
+    Public Sub Opens_the_main_window_with_the_lists_the_eighth_product_and_the_status_bar()
+        OnUiThread(Sub()
+                       Using answers As New DialogAnswers(DialogResult.Cancel, DialogResult.OK)
+                           Dim main As CalvaTia.frmMain = StartMain()
+
+                           Assert.Equal({"Programın deneme sürümünü kullanıyorsunuz. Deneme sürenizin bitmesine 20 gün kalmıştır.", "Hastalık ve zararlı resimleri yüklenmemiş. CalvaTia'nın güncelleme yapması gerekmektedir. Güvenlik duvarı uyarılarına 'izin ver' demelisiniz."},
+                                        {CalvaTia.My.MyProject.Forms.frmDemoStatus.lblDurum.Text, answers.Seen(1)})
+                           Assert.True(main.Enabled)
+                           Assert.Equal(12, main.tblIlac.Rows.Count)
+                           Assert.Equal(14, main.tblZararli.Rows.Count)
+                           Assert.Equal("Klorfos 48 EC", CalvaTia.My.MyProject.Forms.frmIlarcAra.lblIlacAdi.Text)
+                           Assert.Equal("Chlorpyrifos-ethyl 480 g/l", CalvaTia.My.MyProject.Forms.frmIlarcAra.lblAktifMadde.Text)
+                           Assert.Equal("D.1", main.tssDatabase.Text)
+                           Assert.Equal("Versiyon " & GetType(CalvaTia.frmMain).Assembly.GetName.Version.ToString, StatusText(main, "tssVersion"))
+                           Assert.Equal("99 deneme kullanımınız kalmıştır.", StatusText(main, "tssLisans"))
+                           Assert.Equal("1", My.Computer.Registry.GetValue(ProgramKey, "Counter", ""))
+                       End Using
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Shows_the_institution_and_no_notice_when_the_pictures_are_there()
+        My.Computer.Registry.SetValue(ProgramKey, "FirmaAdi", "Kozan Ziraat Odası")
+        Directory.CreateDirectory(Path.Combine(Folder, "Images"))
+        File.WriteAllText(Path.Combine(Folder, "Images/NoImage.jpg"), "")
+        OnUiThread(Sub()
+                       Using answers As New DialogAnswers(DialogResult.Cancel)
+                           Dim main As CalvaTia.frmMain = StartMain()
+                           Pump(200)
+                           Assert.Equal({"Lisans Durumu"}, answers.Seen)
+                           Assert.Equal("Kozan Ziraat Odası", StatusText(main, "tssKurum"))
+                       End Using
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub After_the_trial_names_are_masked_and_equivalents_cut_to_seven()
+        My.Computer.Registry.SetValue(ProgramKey, "SD", CalvaTia.mdlMain.CreateDateFormat(Now.AddDays(-(CalvaTia.mdlMain.DemoTime + 1))))
+        For id As Integer = 20 To 27
+            Execute("INSERT INTO tblIlac (IlacID, Adi, RuhsatAnaID, EtkiliMaddeID, MaddeMiktari, FormulasyonID, FirmaID, TipiID) VALUES (" & id & ", 'Klorsan " & id & " EC', 6, 6, '480 g/l', 1, 1, 1)")
+        Next
+        OnUiThread(Sub()
+                       Using answers As New DialogAnswers(DialogResult.Cancel, DialogResult.OK)
+                           Dim main As CalvaTia.frmMain = StartMain()
+                           Dim details As CalvaTia.frmIlarcAra = CalvaTia.My.MyProject.Forms.frmIlarcAra
+                           Dim equivalents As DataGridView = CType(details.Controls.Find("dgMuadil", True)(0), DataGridView)
+
+                           Assert.StartsWith("Deneme süreniz dolmuştur.", CalvaTia.My.MyProject.Forms.frmDemoStatus.lblDurum.Text)
+                           Assert.Equal("*hlorpyrifos-ethyl 480 g/l", details.lblAktifMadde.Text)
+                           Assert.Equal(7, equivalents.Rows.Count)
+                           Assert.Equal("K****** 48 EC", equivalents.Rows(0).Cells("cAdi").Value)
+                           Assert.True(details.Controls.Find("lblExpired", True)(0).Visible)
+                       End Using
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Closing_asks_and_after_yes_compacts_the_database()
+        Dim database As String = Path.Combine(Folder, "Data/Database.dat")
+        Execute("CREATE TABLE tblBos (Veri nvarchar(4000))")
+        For i As Integer = 1 To 200
+            Execute("INSERT INTO tblBos VALUES ('" & New String("x"c, 4000) & "')")
+        Next
+        Execute("DROP TABLE tblBos")
+        Dim before As Long = New FileInfo(database).Length
+        OnUiThread(Sub()
+                       Using answers As New DialogAnswers(DialogResult.Cancel, DialogResult.OK)
+                           Dim main As CalvaTia.frmMain = StartMain()
+                           answers.Add(DialogResult.No)
+                           main.Close()
+                           Assert.True(main.Visible)
+                           answers.Add(DialogResult.Yes)
+                           main.Close()
+                           Assert.Equal("Programdan çıkmak istediğinize emin misiniz?", answers.Seen.Last)
+                           Assert.True(CalvaTia.My.MyProject.Forms.frmWait.Visible)
+                       End Using
+                   End Sub)
+        Assert.Equal(ConnectionState.Closed, CalvaTia.mdlMain.sConBag.State)
+        Assert.True(New FileInfo(database).Length < before / 2)
+    End Sub
+
+End Class
