@@ -43,6 +43,7 @@ Public Class StartupTests
                            Assert.Equal("Versiyon " & GetType(CalvaTia.frmMain).Assembly.GetName.Version.ToString, StatusText(main, "tssVersion"))
                            Assert.Equal("99 deneme kullanımınız kalmıştır.", StatusText(main, "tssLisans"))
                            Assert.Equal("1", My.Computer.Registry.GetValue(ProgramKey, "Counter", ""))
+                           Assert.StartsWith(Application.ExecutablePath & ":*:Enabled:", My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SYSTEM\CurrentControlSet\Services\SharedAccess\Parameters\FirewallPolicy\StandardProfile\AuthorizedApplications\List", Application.ExecutablePath, ""))
                        End Using
                    End Sub)
     End Sub
