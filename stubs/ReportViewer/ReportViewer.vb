@@ -2,10 +2,10 @@
 ' the local report's parameters and data rows as plain text, or, when the report cannot be
 ' loaded, the error. Text holds what the viewer shows.
 Public Class ReportViewer
-    Inherits Control
+    Inherits ContainerControl
 
-    Private ReadOnly mView As New TextBox With {.Multiline = True, .ReadOnly = True, .WordWrap = False,
-        .ScrollBars = ScrollBars.Both, .Dock = DockStyle.Fill, .Font = New Font(FontFamily.GenericMonospace, 9)}
+    Private ReadOnly mView As New TextBox With {.Font = New Font(FontFamily.GenericMonospace, 9), .Multiline = True,
+        .ReadOnly = True, .WordWrap = False, .ScrollBars = ScrollBars.Both, .Dock = DockStyle.Fill}
 
     Public Sub New()
         Controls.Add(mView)
