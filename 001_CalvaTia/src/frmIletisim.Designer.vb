@@ -239,14 +239,12 @@ Partial Class frmIletisim
         Me.cbIlce.MaxDropDownItems = 30
         Me.cbIlce.Name = "cbIlce"
         Me.cbIlce.Size = New System.Drawing.Size(248, 24)
-        Me.cbIlce.Sorted = True
         Me.cbIlce.TabIndex = 7
         '
         'cbIl
         '
         Me.cbIl.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cbIl.FormattingEnabled = True
-        Me.cbIl.ItemHeight = 16
         Me.cbIl.Location = New System.Drawing.Point(135, 92)
         Me.cbIl.Margin = New System.Windows.Forms.Padding(4)
         Me.cbIl.MaxDropDownItems = 30

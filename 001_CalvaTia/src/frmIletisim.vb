@@ -97,8 +97,8 @@ Public Class frmIletisim
         My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\CalvaTia", "Cep", txtCepTelefon.Text)
         My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\CalvaTia", "Adres", txtAdres.Text)
         My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\CalvaTia", "Email", txtemail.Text)
-        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\CalvaTia", "IlID", cbIl.SelectedValue, Microsoft.Win32.RegistryValueKind.String)
-        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\CalvaTia", "IlceID", cbIlce.SelectedValue, Microsoft.Win32.RegistryValueKind.String)
+        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\CalvaTia", "IlID", cbIl.SelectedValue.ToString, Microsoft.Win32.RegistryValueKind.String)
+        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\CalvaTia", "IlceID", cbIlce.SelectedValue.ToString, Microsoft.Win32.RegistryValueKind.String)
 
         UserInfo.IlID = cbIl.SelectedValue
         UserInfo.IlceID = cbIlce.SelectedValue
@@ -150,12 +150,12 @@ Public Class frmIletisim
         myAdapter.SelectCommand.CommandText = "Select IlID,Il from tblIl"
         If myDataset.Tables.Contains("tblIl") Then myDataset.Tables("tblIl").Clear()
         myAdapter.Fill(myDataset, "tblIl")
-        cbIl.DataSource = myDataset
-        cbIl.DisplayMember = "tblIl.Il"
-        cbIl.ValueMember = "tblIl.IlID"
+        cbIl.DataSource = myDataset.Tables("tblIl")
+        cbIl.DisplayMember = "Il"
+        cbIl.ValueMember = "IlID"
         blnLoadMode = False
 
-        cbIl.SelectedValue = UserInfo.IlID
+        cbIl.SelectedValue = CByte(UserInfo.IlID)
 
         cbIl_SelectedIndexChanged(Me, Nothing)
 
@@ -174,11 +174,11 @@ Public Class frmIletisim
 
 
         myAdapter.Fill(myDataset, "tblIlce")
-        cbIlce.DataSource = myDataset
-        cbIlce.DisplayMember = "tblIlce.Ilce"
-        cbIlce.ValueMember = "tblIlce.IlceID"
+        cbIlce.DataSource = New DataView(myDataset.Tables("tblIlce"), "", "Ilce", DataViewRowState.CurrentRows)
+        cbIlce.DisplayMember = "Ilce"
+        cbIlce.ValueMember = "IlceID"
 
-        cbIlce.SelectedValue = UserInfo.IlceID
+        cbIlce.SelectedValue = CShort(UserInfo.IlceID)
     End Sub
 
     Private Sub txtTelefon_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles txtTelefon.KeyPress, txtCepTelefon.KeyPress
@@ -239,7 +239,11 @@ Public Class frmIletisim
             My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\CalvaTia", "ID", dt.Rows(0).Item("ID").ToString())
             My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\CalvaTia", "Counter", dt.Rows(0).Item("Kullanım").ToString())
 
-            UserInfo.IlID = cbIl.SelectedValue
+            ' The province is the one that holds the member's district.
+            Dim cmdIl As New SqlCeCommand("Select IlID from tblIlce Where IlceID=@IlceID", sConBag)
+            cmdIl.Parameters.AddWithValue("@IlceID", dt.Rows(0).Item("İlçeID"))
+            UserInfo.IlID = Val(cmdIl.ExecuteScalar() & "")
+            My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\CalvaTia", "IlID", UserInfo.IlID.ToString, Microsoft.Win32.RegistryValueKind.String)
             UserInfo.IlceID = dt.Rows(0).Item("İlçeID")
             UserInfo.YetkiliAdi = dt.Rows(0).Item("AdıSoyadı").ToString()
             UserInfo.KurumAdi = dt.Rows(0).Item("FirmaAdı").ToString()
