@@ -51,7 +51,7 @@ Public Class frmBilgiGonder
             lblStatus.Text = "Mailiniz gönderilemedi."
         End If
 
-        ' The description and attachment name are cleared whether or not sending succeeded, while
+        ' The description and attachment are cleared whether or not sending succeeded, while
         ' the contact fields are kept.
         ResetFormText()
 
@@ -115,7 +115,7 @@ Public Class frmBilgiGonder
     Private Sub ResetFormText()
         txtAciklama.Text = ""
         txtAttach.Text = ""
-
+        txtAttach.Tag = ""
 
     End Sub
 
