@@ -1,0 +1,99 @@
+''' <summary>
+''' Registering a licence number from the help menu (frmRegister). The numbers are made up, so
+''' the program refuses them and stays in its trial.
+''' </summary>
+Public Class LicenceTests
+
+    Public Sub New()
+        ResetRegistry()
+        ' The trial as the program's start finds it, begun five days ago.
+        Microsoft.Win32.Registry.SetValue(ProgramKey, "SD", CalvaTia.mdlMain.CreateDateFormat(Today.AddDays(-5)))
+        CalvaTia.mdlMain.CheckLicence()
+    End Sub
+
+    ''' <summary>
+    ''' Enters the number in frmRegister, opened from the main form's menu, saves it and closes
+    ''' the form; returns the texts of the dialogs that opened.
+    ''' </summary>
+    Private Function Register(ByVal ParamArray parts() As String) As List(Of String)
+        Dim seen As List(Of String) = Nothing
+        OnUiThread(Sub()
+                       Using answers As New DialogAnswers(New Action(Of Form)(Sub(f As Form)
+                                                                                  Dim form As CalvaTia.frmRegister = CType(f, CalvaTia.frmRegister)
+                                                                                  Dim boxes As TextBox() = {form.txtSerial1, form.txtSerial2, form.txtSerial3, form.txtSerial4, form.txtOem2}
+                                                                                  For i As Integer = 0 To 4
+                                                                                      boxes(i).Text = parts(i)
+                                                                                  Next
+                                                                                  ' Clicked once this answer is done: no answer comes while one runs.
+                                                                                  form.BeginInvoke(New Action(Sub()
+                                                                                                                  form.btnKaydet.PerformClick()
+                                                                                                                  form.btnKapat.PerformClick()
+                                                                                                              End Sub))
+                                                                              End Sub), DialogResult.OK)
+                           ClickItem(CalvaTia.My.MyProject.Forms.frmMain, "LisansNumarasıKayıdıToolStripMenuItem")
+                           seen = answers.Seen
+                       End Using
+                   End Sub)
+        Return seen
+    End Function
+
+    Private Sub AssertStillInTrial()
+        Assert.False(CalvaTia.mdlMain.LicenceStatus.Licenced)
+        Assert.False(CalvaTia.mdlMain.LicenceStatus.Expired)
+        Assert.Equal(5, CInt(CalvaTia.mdlMain.LicenceStatus.UsedDays))
+        Assert.Equal(1, Microsoft.Win32.Registry.GetValue(ProgramKey, "Processing", Nothing))
+    End Sub
+
+    <Fact>
+    Public Sub A_made_up_number_is_stored_checked_and_refused()
+        Dim seen As List(Of String) = Register("ABC", "DEF", "123", "456", "12340101010")
+
+        Assert.Equal({"Lisans Numarası Kaydı", "Girdiğiniz lisans numarası bu bilgisayar için geçerli değildir. Lütfen numarayı kontrol ediniz."}, seen)
+        AssertStillInTrial()
+        For Each name As String In {"Serial1", "Serial2", "Serial3", "Serial4", "Oem2"}
+            Assert.Equal("", Microsoft.Win32.Registry.GetValue(ProgramKey, name, ""))
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' A number dated more than a year ahead makes the check end the trial, and one whose date
+    ''' can't be read stops the check: refused, neither may end the trial or the next start.
+    ''' </summary>
+    <Fact>
+    Public Sub A_number_the_check_takes_as_forged_or_cant_read_leaves_the_trial_running()
+        For Each oem2 As String In {"12349901010", "ABCDEFGHIJK"}
+            Dim seen As List(Of String) = Register("ABC", "DEF", "123", "456", oem2)
+
+            Assert.Equal(2, seen.Count)
+            Assert.StartsWith("Girdiğiniz lisans numarası", seen(1))
+            AssertStillInTrial()
+            CalvaTia.mdlMain.CheckLicence()
+            AssertStillInTrial()
+        Next
+    End Sub
+
+End Class
+
+Friend Module MainMenu
+
+    ''' <summary>
+    ''' Clicks the item of the form's menu or toolbar that has this name, as the user does.
+    ''' </summary>
+    Friend Sub ClickItem(ByVal main As Form, ByVal name As String)
+        Dim items As New Queue(Of ToolStripItem)(main.Controls.OfType(Of ToolStrip)().SelectMany(Function(s) s.Items.Cast(Of ToolStripItem)))
+        Do
+            Dim item As ToolStripItem = items.Dequeue()
+            If item.Name = name Then
+                item.PerformClick()
+                Exit Sub
+            End If
+            ' Mono's Items.Find does not look into the drop-down menus.
+            If TypeOf item Is ToolStripDropDownItem Then
+                For Each child As ToolStripItem In CType(item, ToolStripDropDownItem).DropDownItems
+                    items.Enqueue(child)
+                Next
+            End If
+        Loop
+    End Sub
+
+End Module
