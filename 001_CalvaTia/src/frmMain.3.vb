@@ -214,7 +214,8 @@ Partial Public Class frmMain
     ''' </summary>
     Public Sub updateProgram()
         If MsgBox("CalvaTia © 2014 Yazılımın yeni bir sürümünü tespit etti ve indirdi. Bu güncellemeyi şimdi yükleme ister misiniz?", MsgBoxStyle.YesNo Or MsgBoxStyle.Information, "CalvaTia © 2014 Güncelleme Onay") = MsgBoxResult.Yes Then
-            Shell(My.Application.Info.DirectoryPath & "\Update.exe", AppWinStyle.NormalFocus)
+            ' Update.exe finds its own files beside it only when its path has this system's separator.
+            Shell(IO.Path.Combine(My.Application.Info.DirectoryPath, "Update.exe"), AppWinStyle.NormalFocus)
             End
         End If
     End Sub
