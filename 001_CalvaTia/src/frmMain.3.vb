@@ -351,7 +351,7 @@ Partial Public Class frmMain
         ' The clicked item's Tag holds the path opened with its associated program.
         mDoc.StartInfo.FileName = e.ClickedItem.Tag
         mDoc.StartInfo.CreateNoWindow = True
-        mDoc.Start()
+        StartWithDesktop(mDoc)
     End Sub
 
     Private Sub LisansSatınAlToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LisansSatınAlToolStripMenuItem.Click
@@ -366,7 +366,7 @@ Partial Public Class frmMain
         Dim mDoc As New Process
         mDoc.StartInfo.FileName = "http://www.farmhelp.example/windows/demo.htm"
         mDoc.StartInfo.CreateNoWindow = True
-        mDoc.Start()
+        StartWithDesktop(mDoc)
     End Sub
 
     Private Sub tssVersion_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tssVersion.Click

@@ -275,7 +275,7 @@ Public Class frmZararliAra
                 ' file type is associated with.
                 myProcess.StartInfo.FileName = CStr(pbDokuman.Tag)
                 myProcess.StartInfo.CreateNoWindow = True
-                myProcess.Start()
+                StartWithDesktop(myProcess)
             End If
         Catch ex As Exception
             MsgBox("Bu dökümanı açarken bir hata oluştu ve açılamadı. Bilgisayarınızda Acrobat Reader programının yüklü olduğundan emin olun." & vbCrLf & "Hata Tanımı : " & ex.Message, MsgBoxStyle.Critical)
