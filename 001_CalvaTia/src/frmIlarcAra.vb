@@ -301,9 +301,9 @@ Public Class frmIlarcAra
                 'Bitkinin Altındaki Hastalıklar
                 e.Node.Expand()
                 If Not IsDBNull(e.Node.Tag) Then
-                    ' The image path is the application folder plus "\Images\" plus the pest's
-                    ' Resim value.
-                    frmPreview.PrintPreview(e.Node.Parent.Text, e.Node.Text, My.Application.Info.DirectoryPath & "\Images\" & e.Node.Tag)
+                    ' The image is the first file of the pest's '|'-separated Resim list, in the
+                    ' Images folder.
+                    frmPreview.PrintPreview(e.Node.Parent.Text, e.Node.Text, IO.Path.Combine(My.Application.Info.DirectoryPath, "Images", Split(e.Node.Tag, "|")(0)))
                     frmPreview.ShowDialog()
                 End If
 

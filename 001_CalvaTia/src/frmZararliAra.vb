@@ -38,7 +38,7 @@ Public Class frmZararliAra
             ' With no matching products, bsIlac.Position is -1 and this indexer throws. The Catch
             ' below then shows the message, and the pictures and row marks are left from the
             ' previous search.
-            strImage = My.Application.Info.DirectoryPath & "\Documents\" & tblIlac.Rows(bsIlac.Position)("Dokuman")
+            strImage = IO.Path.Combine(My.Application.Info.DirectoryPath, "Documents", tblIlac.Rows(bsIlac.Position)("Dokuman").ToString)
             If strImage.Length > 0 Then
                 ' An empty Dokuman leaves only the folder path, and File.Exists is false for a
                 ' folder, so the icon stays hidden.
@@ -117,7 +117,7 @@ Public Class frmZararliAra
         ' i is a Byte, so a list with more than 256 parts throws an overflow before any of it is
         ' added.
         For i = 0 To strResimDizisi.GetUpperBound(0)
-            strImagePath = My.Application.Info.DirectoryPath & "\Images\" & IIf(strResimDizisi(i) = "", "NoImage.jpg", strResimDizisi(i))
+            strImagePath = IO.Path.Combine(My.Application.Info.DirectoryPath, "Images", IIf(strResimDizisi(i) = "", "NoImage.jpg", strResimDizisi(i)))
             If File.Exists(strImagePath) Then
                 myRow = tblResim.NewRow()
                 myRow("ImagePath") = strImagePath
@@ -250,9 +250,9 @@ Public Class frmZararliAra
         strField = dgMuadil.Columns(e.ColumnIndex).Name
 
         Select Case strField
-            Case "cIlacAdi"
+            Case "cAdi"
                 frmMain.txtIlacAdi.Focus()
-                frmMain.txtIlacAdi.Text = CStr(dgMuadil("cIlacAdi", dgMuadil.CurrentRow.Index).Value)
+                frmMain.txtIlacAdi.Text = CStr(dgMuadil("cAdi", dgMuadil.CurrentRow.Index).Value)
                 frmMain.tcMain.SelectTab(0)
                 Me.Close()
         End Select
