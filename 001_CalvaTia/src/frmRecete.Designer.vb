@@ -514,8 +514,8 @@ Partial Class frmRecete
         '
         Me.cbIlce.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.cbIlce.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsReceteUst, "Ilce", True))
-        Me.cbIlce.DataSource = Me.dsRecete
-        Me.cbIlce.DisplayMember = "tblIlce.Ilce"
+        Me.cbIlce.DataSource = Me.tblIlce
+        Me.cbIlce.DisplayMember = "Ilce"
         Me.cbIlce.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cbIlce.FormattingEnabled = True
         Me.cbIlce.Location = New System.Drawing.Point(655, 75)
@@ -523,7 +523,7 @@ Partial Class frmRecete
         Me.cbIlce.Name = "cbIlce"
         Me.cbIlce.Size = New System.Drawing.Size(158, 21)
         Me.cbIlce.TabIndex = 15
-        Me.cbIlce.ValueMember = "tblIlce.IlceID"
+        Me.cbIlce.ValueMember = "IlceID"
         '
         'Label2
         '
@@ -539,8 +539,8 @@ Partial Class frmRecete
         '
         Me.cbIl.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.cbIl.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bsReceteUst, "Il", True))
-        Me.cbIl.DataSource = Me.dsRecete
-        Me.cbIl.DisplayMember = "tblIl.Il"
+        Me.cbIl.DataSource = Me.tblIl
+        Me.cbIl.DisplayMember = "Il"
         Me.cbIl.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cbIl.FormattingEnabled = True
         Me.cbIl.Location = New System.Drawing.Point(655, 48)
@@ -548,7 +548,7 @@ Partial Class frmRecete
         Me.cbIl.Name = "cbIl"
         Me.cbIl.Size = New System.Drawing.Size(158, 21)
         Me.cbIl.TabIndex = 13
-        Me.cbIl.ValueMember = "tblIl.IlID"
+        Me.cbIl.ValueMember = "IlID"
         '
         'Label1
         '

@@ -42,9 +42,10 @@ Public Class frmRecete
                 If MsgBox("Bu etkili madde satırını silmek istediğinizden emin misiniz?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Satır Sil") = MsgBoxResult.No Then
                     Exit Sub
                 ElseIf Me.tblReceteAlt.Rows.Count > 0 Then
-                    ' Removing the bound grid row also removes its row from tblReceteAlt. The
+                    ' Removing the binding source's current row removes it from tblReceteAlt and
+                    ' the grid (Mono's grid Rows.Remove leaves the bound row in the table). The
                     ' count check avoids acting on a missing current row.
-                    Me.dgRecete.Rows.Remove(Me.dgRecete.CurrentRow)
+                    Me.bsReceteAlt.RemoveCurrent()
                 End If
             Case Keys.F9    ''Reçete Yazdir
                 ' ReceteUstID stays 0 until a save in this form assigns one.
@@ -196,7 +197,9 @@ Public Class frmRecete
         myAdapter.SelectCommand.CommandText = "Select IlID,Il from tblIl"
         Me.tblIl.Clear()
         myAdapter.Fill(Me.tblIl)
-        Me.cbIl.SelectedValue = UserInfo.IlID
+        ' The lists hold IlID as Byte and IlceID as Short; Mono finds a SelectedValue by Equals, so
+        ' the number is given in the same type.
+        Me.cbIl.SelectedValue = CByte(UserInfo.IlID)
 
         '10 mart 2013
         cbIl_SelectedIndexChanged(Me, Nothing)
@@ -250,9 +253,10 @@ Public Class frmRecete
     End Sub
 
     Private Sub tsBar_ItemClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles tsBar.ItemClicked
-        ' Each toolbar button's Tag holds a SendKeys string such as "{F5}", so a click runs the
-        ' same KeyDown branch as the shortcut key. This relies on KeyPreview being True.
-        SendKeys.Send(e.ClickedItem.Tag)
+        ' Each toolbar button's Tag holds its shortcut key as SendKeys writes it, such as "{F5}", and
+        ' a click runs the same KeyDown branch as the key. The handler is called directly: Mono's
+        ' SendKeys does not deliver function keys.
+        frmRecete_KeyDown(Me, New KeyEventArgs([Enum].Parse(GetType(Keys), CStr(e.ClickedItem.Tag).Trim("{"c, "}"c).Replace("ESC", "Escape"))))
     End Sub
 
     Private Sub cbIl_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbIl.SelectedIndexChanged
@@ -265,6 +269,6 @@ Public Class frmRecete
         myAdapter.SelectCommand.Parameters.AddWithValue("@IlID", Me.cbIl.SelectedValue)
         Me.tblIlce.Clear()
         myAdapter.Fill(Me.tblIlce)
-        Me.cbIlce.SelectedValue = UserInfo.IlceID
+        Me.cbIlce.SelectedValue = CShort(UserInfo.IlceID)
     End Sub
 End Class

@@ -142,14 +142,14 @@ Partial Class frmReceteDetay
         'EtkiliMaddeIDDataGridViewTextBoxColumn
         '
         Me.EtkiliMaddeIDDataGridViewTextBoxColumn.DataPropertyName = "EtkiliMaddeID"
-        Me.EtkiliMaddeIDDataGridViewTextBoxColumn.DataSource = Me.dsRecete
-        Me.EtkiliMaddeIDDataGridViewTextBoxColumn.DisplayMember = "tblEtkiliMadde.EtkiliMadde"
+        Me.EtkiliMaddeIDDataGridViewTextBoxColumn.DataSource = Me.tblEtkiliMadde
+        Me.EtkiliMaddeIDDataGridViewTextBoxColumn.DisplayMember = "EtkiliMadde"
         Me.EtkiliMaddeIDDataGridViewTextBoxColumn.DisplayStyle = System.Windows.Forms.DataGridViewComboBoxDisplayStyle.ComboBox
         Me.EtkiliMaddeIDDataGridViewTextBoxColumn.HeaderText = "Etkili Madde"
         Me.EtkiliMaddeIDDataGridViewTextBoxColumn.Name = "EtkiliMaddeIDDataGridViewTextBoxColumn"
         Me.EtkiliMaddeIDDataGridViewTextBoxColumn.Resizable = System.Windows.Forms.DataGridViewTriState.[True]
         Me.EtkiliMaddeIDDataGridViewTextBoxColumn.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Automatic
-        Me.EtkiliMaddeIDDataGridViewTextBoxColumn.ValueMember = "tblEtkiliMadde.EtkiliMaddeID"
+        Me.EtkiliMaddeIDDataGridViewTextBoxColumn.ValueMember = "EtkiliMaddeID"
         Me.EtkiliMaddeIDDataGridViewTextBoxColumn.Width = 180
         '
         'dsRecete
@@ -231,14 +231,14 @@ Partial Class frmReceteDetay
         'FormulasyonIDDataGridViewTextBoxColumn
         '
         Me.FormulasyonIDDataGridViewTextBoxColumn.DataPropertyName = "FormulasyonID"
-        Me.FormulasyonIDDataGridViewTextBoxColumn.DataSource = Me.dsRecete
-        Me.FormulasyonIDDataGridViewTextBoxColumn.DisplayMember = "tblFormulasyon.Formulasyon"
+        Me.FormulasyonIDDataGridViewTextBoxColumn.DataSource = Me.tblFormulasyon
+        Me.FormulasyonIDDataGridViewTextBoxColumn.DisplayMember = "Formulasyon"
         Me.FormulasyonIDDataGridViewTextBoxColumn.DisplayStyle = System.Windows.Forms.DataGridViewComboBoxDisplayStyle.ComboBox
         Me.FormulasyonIDDataGridViewTextBoxColumn.HeaderText = "Form"
         Me.FormulasyonIDDataGridViewTextBoxColumn.Name = "FormulasyonIDDataGridViewTextBoxColumn"
         Me.FormulasyonIDDataGridViewTextBoxColumn.Resizable = System.Windows.Forms.DataGridViewTriState.[True]
         Me.FormulasyonIDDataGridViewTextBoxColumn.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Automatic
-        Me.FormulasyonIDDataGridViewTextBoxColumn.ValueMember = "tblFormulasyon.FormulasyonID"
+        Me.FormulasyonIDDataGridViewTextBoxColumn.ValueMember = "FormulasyonID"
         Me.FormulasyonIDDataGridViewTextBoxColumn.Width = 65
         '
         'cKullanimDozu

@@ -9,9 +9,9 @@ Public Class frmReceteDetay
 #Region "Menü Söz Dizimi"
 
     Private Sub tsBar_ItemClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles tsBar.ItemClicked
-        ' Each button's Tag holds its shortcut key; with KeyPreview on, the KeyDown handler serves
-        ' both clicks and keys.
-        System.Windows.Forms.SendKeys.Send(e.ClickedItem.Tag)
+        ' Each button's Tag holds its shortcut key as SendKeys writes it ("{F5}"); the KeyDown
+        ' handler serves both clicks and keys.
+        frmReceteDetay_KeyDown(Me, New KeyEventArgs([Enum].Parse(GetType(Keys), CStr(e.ClickedItem.Tag).Trim("{"c, "}"c).Replace("ESC", "Escape"))))
     End Sub
 
 #End Region
@@ -28,19 +28,21 @@ Public Class frmReceteDetay
             Case Keys.F4
                 If tblRecete.Rows.Count = 0 Then Exit Sub
                 If MsgBox("Bu kayıdı silmek istediğinize emin misiniz?", MsgBoxStyle.YesNo + MsgBoxStyle.Information, "Silme Onay") = MsgBoxResult.No Then Exit Sub
-                ' Removing the grid row only marks the bound row deleted; the database row goes on
-                ' the next F5 save.
-                dgReceteAlt.Rows.Remove(dgReceteAlt.CurrentRow)
+                ' Removing the current row only marks the bound row deleted; the database row goes
+                ' on the next F5 save.
+                bsRecete.RemoveCurrent()
 
             Case Keys.F5
                 ' Rows marked deleted still count, so saving after deleting every line still
                 ' reaches Update.
                 If tblRecete.Rows.Count = 0 Then Exit Sub
                 If MsgBox("Bu bilgileri kaydetmek istediğinize emin misiniz?", MsgBoxStyle.YesNo + MsgBoxStyle.Information, "Kayıt Onay") = MsgBoxResult.No Then Exit Sub
-                ' Validate and EndEdit push the cell being edited into tblRecete; without them
+                ' Validate and EndEdit push the cell being edited into tblRecete, and the binding
+                ' source's EndEdit ends the row's edit (Mono's Validate does not); without them
                 ' that edit is not saved.
                 Me.Validate()
                 dgReceteAlt.EndEdit()
+                bsRecete.EndEdit()
                 myAdapter.Update(tblRecete)
 
         End Select
@@ -106,6 +108,19 @@ Public Class frmReceteDetay
     End Sub
 
 #End Region
+
+    ''' <summary>
+    ''' Mono's grid shows a combo cell's value rather than its name, so the name is looked up in the
+    ''' column's list.
+    ''' </summary>
+    Private Sub dgReceteAlt_CellFormatting(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles dgReceteAlt.CellFormatting
+        Dim col As DataGridViewComboBoxColumn = TryCast(dgReceteAlt.Columns(e.ColumnIndex), DataGridViewComboBoxColumn)
+        If col Is Nothing OrElse IsDBNull(e.Value) OrElse IsNothing(e.Value) Then Exit Sub
+        Dim found() As DataRow = CType(col.DataSource, DataTable).Select(col.ValueMember & "=" & e.Value.ToString)
+        If found.Length = 0 Then Exit Sub
+        e.Value = found(0)(col.DisplayMember)
+        e.FormattingApplied = True
+    End Sub
 
 #Region "Form Load"
     Private Sub frmReceteDetay_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load

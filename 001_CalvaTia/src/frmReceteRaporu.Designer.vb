@@ -127,7 +127,8 @@ Partial Class frmReceteRaporu
         '
         'DataColumn22
         '
-        Me.DataColumn22.ColumnName = "Ilce"
+        Me.DataColumn22.ColumnName = "IlceID"
+        Me.DataColumn22.DataType = GetType(Short)
         '
         'DataColumn23
         '
@@ -213,12 +214,12 @@ Partial Class frmReceteRaporu
         'cUretici
         '
         Me.cUretici.DataPropertyName = "UreticiNo"
-        Me.cUretici.DataSource = Me.dsRecete
-        Me.cUretici.DisplayMember = "tblUretici.AdiSoyadi"
+        Me.cUretici.DataSource = Me.tblUretici
+        Me.cUretici.DisplayMember = "AdiSoyadi"
         Me.cUretici.DisplayStyle = System.Windows.Forms.DataGridViewComboBoxDisplayStyle.ComboBox
         Me.cUretici.HeaderText = "Üretici"
         Me.cUretici.Name = "cUretici"
-        Me.cUretici.ValueMember = "tblUretici.UreticiNo"
+        Me.cUretici.ValueMember = "UreticiNo"
         '
         'MahalleKoyDataGridViewTextBoxColumn
         '
@@ -248,7 +249,7 @@ Partial Class frmReceteRaporu
         '
         'IlceDataGridViewTextBoxColumn
         '
-        Me.IlceDataGridViewTextBoxColumn.DataPropertyName = "MahalleKoy"
+        Me.IlceDataGridViewTextBoxColumn.DataPropertyName = "IlceID"
         Me.IlceDataGridViewTextBoxColumn.HeaderText = "İlçesi"
         Me.IlceDataGridViewTextBoxColumn.Name = "IlceDataGridViewTextBoxColumn"
         Me.IlceDataGridViewTextBoxColumn.Width = 75
@@ -471,8 +472,8 @@ Partial Class frmReceteRaporu
         'cbIlce
         '
         Me.cbIlce.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.cbIlce.DataSource = Me.dsRecete
-        Me.cbIlce.DisplayMember = "tblIlce.Ilce"
+        Me.cbIlce.DataSource = Me.tblIlce
+        Me.cbIlce.DisplayMember = "Ilce"
         Me.cbIlce.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cbIlce.FormattingEnabled = True
         Me.cbIlce.Location = New System.Drawing.Point(684, 75)
@@ -480,7 +481,7 @@ Partial Class frmReceteRaporu
         Me.cbIlce.Name = "cbIlce"
         Me.cbIlce.Size = New System.Drawing.Size(158, 21)
         Me.cbIlce.TabIndex = 15
-        Me.cbIlce.ValueMember = "tblIlce.IlceID"
+        Me.cbIlce.ValueMember = "IlceID"
         '
         'Label2
         '

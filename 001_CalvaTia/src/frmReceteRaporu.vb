@@ -21,21 +21,23 @@ Public Class frmReceteRaporu
             Case Keys.F4
                 If tblGecmis.Rows.Count = 0 Then Exit Sub
                 If MsgBox("Bu reçeteyi silmek istediğinize emin misiniz?", MsgBoxStyle.Information Or MsgBoxStyle.YesNo, "Silme Onay") = MsgBoxResult.No Then Exit Sub
-                ' Child rows in tblReceteAlt are deleted first by ReceteUstID. Removing the grid
+                ' Child rows in tblReceteAlt are deleted first by ReceteUstID. Removing the current
                 ' row then marks the bound DataRow as deleted, and Update sends the parent delete
                 ' through the builder's delete command.
                 Dim obj As New SqlCeCommand("Delete from tblReceteAlt Where ReceteUstID =@ReceteUstID", sConBag)
                 obj.Parameters.AddWithValue("@ReceteUstID", dgGecmis("cReceteUstID", dgGecmis.CurrentRow.Index).Value)
                 obj.ExecuteNonQuery()
-                dgGecmis.Rows.Remove(dgGecmis.CurrentRow)
+                bsGecmis.RemoveCurrent()
                 myAdapter.Update(tblGecmis)
             Case Keys.F5
                 If tblGecmis.Rows.Count = 0 Then Exit Sub
                 If MsgBox("Bu bilgileri kaydetmek istediğinize emin misiniz?", MsgBoxStyle.Information Or MsgBoxStyle.YesNo, "Kayıt Onay") = MsgBoxResult.No Then Exit Sub
-                ' Validate and EndEdit push a pending cell edit into the DataRow, so Update sees
+                ' Validate and EndEdit push a pending cell edit into the DataRow, and the binding
+                ' source's EndEdit ends the row's edit (Mono's Validate does not), so Update sees
                 ' it as modified.
                 Validate()
                 dgGecmis.EndEdit()
+                bsGecmis.EndEdit()
                 myAdapter.Update(tblGecmis)
             Case Keys.F8
                 If tblGecmis.Rows.Count = 0 Then Exit Sub
@@ -70,37 +72,42 @@ Public Class frmReceteRaporu
             strSQL &= "tblReceteUst.UreticiNo=@UreticiNo And "
             myAdapter.SelectCommand.Parameters.AddWithValue("@UreticiNo", txtUreticiNo.Text)
         End If
-        If cbBitki.SelectedText <> "" Then
+        If cbBitki.Text <> "" Then
             strSQL &= "tblReceteUst.Bitki=@Bitki And "
             myAdapter.SelectCommand.Parameters.AddWithValue("@Bitki", cbBitki.Text)
         End If
-        If cbHastalik.SelectedText <> "" Then
+        If cbHastalik.Text <> "" Then
             strSQL &= "tblReceteUst.Hastalik=@Hastalik And "
             myAdapter.SelectCommand.Parameters.AddWithValue("@Hastalik", cbHastalik.Text)
         End If
-        If cbMevki.SelectedText <> "" Then
-            strSQL &= "tblReceteUst.Mevki=@Mevki And "
-            myAdapter.SelectCommand.Parameters.AddWithValue("@Mevki", cbMevki.Text)
+        If cbMevki.Text <> "" Then
+            strSQL &= "tblReceteUst.MahalleKoy=@MahalleKoy And "
+            myAdapter.SelectCommand.Parameters.AddWithValue("@MahalleKoy", cbMevki.Text)
         End If
-        If cbIlce.SelectedText <> "" Then
+        If cbIlce.Text <> "" Then
             strSQL &= "tblReceteUst.IlceID=@IlceID And "
-            myAdapter.SelectCommand.Parameters.AddWithValue("@IlceID", cbIlce.SelectedText)
+            myAdapter.SelectCommand.Parameters.AddWithValue("@IlceID", cbIlce.SelectedValue)
         End If
+        ' The pickers show dates only, so each bound takes the whole of its day.
         If dtTarih1.Checked Then
             strSQL &= "tblReceteUst.tarih>=@Tarih1 And "
             myAdapter.SelectCommand.Parameters.Add("@Tarih1", SqlDbType.DateTime)
-            myAdapter.SelectCommand.Parameters("@Tarih1").Value = dtTarih1.Value
+            myAdapter.SelectCommand.Parameters("@Tarih1").Value = dtTarih1.Value.Date
         End If
         If dtTarih2.Checked Then
             strSQL &= "tblReceteUst.tarih<=@Tarih2 And "
             myAdapter.SelectCommand.Parameters.Add("@Tarih2", SqlDbType.DateTime)
-            myAdapter.SelectCommand.Parameters("@Tarih2").Value = dtTarih2.Value
+            myAdapter.SelectCommand.Parameters("@Tarih2").Value = dtTarih2.Value.Date.AddDays(1).AddTicks(-1)
         End If
         If strSQL.EndsWith("And ") Then strSQL = (strSQL.Substring(0, strSQL.Length - 4))
 
         myAdapter.SelectCommand.CommandText = strSQL
         tblGecmis.Clear()
         myAdapter.Fill(tblGecmis)
+        ' Mono makes the new rows' link cells without the column's "Detay" text, so they show
+        ' nothing to click; setting the column's flag again hands it to them.
+        cDetay.UseColumnTextForLinkValue = False
+        cDetay.UseColumnTextForLinkValue = True
         ' The builder is recreated after each fill because the select text changes. It builds
         ' UPDATE and DELETE from that select, and ReceteUstID in the column list gives it the key.
         cbBuilder = New SqlCeCommandBuilder(myAdapter)
@@ -128,7 +135,7 @@ Public Class frmReceteRaporu
         cbMevki.DisplayMember = "MahalleKoy"
         cbMevki.SelectedIndex = -1
         ' Only districts used by at least one prescription are listed, in IlceID order.
-        myAdapter.SelectCommand.CommandText = "Select TBLIlce.Ilce from tblIlce inner join tblReceteUst on tblIlce.IlceID=tblReceteUst.IlceID  " & _
+        myAdapter.SelectCommand.CommandText = "Select tblReceteUst.IlceID,TBLIlce.Ilce from tblIlce inner join tblReceteUst on tblIlce.IlceID=tblReceteUst.IlceID  " & _
                                                                                                         "Group by tblReceteUst.IlceID,TBLIlce.Ilce Order by tblReceteUst.IlceID"
         tblIlce.Clear()
         myAdapter.Fill(tblIlce)
@@ -141,7 +148,7 @@ Public Class frmReceteRaporu
     End Sub
     Private Sub btnAra_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAra.Click
         ' Goes through the F2 key path so the search opens the same way as from the keyboard.
-        SendKeys.Send("{F2}")
+        frmReceteRaporu_KeyDown(Me, New KeyEventArgs(Keys.F2))
     End Sub
 
     Public Sub New()
@@ -150,19 +157,37 @@ Public Class frmReceteRaporu
     End Sub
 
     Private Sub tsBar_ItemClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles tsBar.ItemClicked
-        ' Each toolbar button's Tag holds a SendKeys string. With KeyPreview on, every action runs
+        ' Each toolbar button's Tag holds its key as SendKeys writes it ("{F4}"). Every action runs
         ' through frmReceteRaporu_KeyDown, so a new button needs both a Tag and a matching Case.
-        SendKeys.Send(e.ClickedItem.Tag)
+        frmReceteRaporu_KeyDown(Me, New KeyEventArgs([Enum].Parse(GetType(Keys), CStr(e.ClickedItem.Tag).Trim("{"c, "}"c).Replace("ESC", "Escape"))))
     End Sub
     Private Sub MySelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbBitki.SelectedIndexChanged, cbMevki.SelectedIndexChanged, cbIlce.SelectedIndexChanged, cbHastalik.SelectedIndexChanged
         SuckDatas()
     End Sub
-    Private Sub My_ValueChanged(ByVal sender As Object, ByVal e As EventArgs) Handles dtTarih1.ValueChanged, dtTarih2.ValueChanged
+    ''' <summary>
+    ''' Mono's DateTimePicker raises no ValueChanged when its check box is clicked, so a click on
+    ''' the picker refreshes the list too.
+    ''' </summary>
+    Private Sub My_ValueChanged(ByVal sender As Object, ByVal e As EventArgs) Handles dtTarih1.ValueChanged, dtTarih2.ValueChanged, dtTarih1.MouseUp, dtTarih2.MouseUp
         SuckDatas()
     End Sub
 
     Private Sub txtUreticiNo_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtUreticiNo.TextChanged
         SuckDatas()
+    End Sub
+
+    ''' <summary>
+    ''' Mono's grid shows a combo cell's value rather than its name, so the grower's name is looked
+    ''' up here, as is the name of the district whose IlceID the İlçesi column holds.
+    ''' </summary>
+    Private Sub dgGecmis_CellFormatting(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles dgGecmis.CellFormatting
+        If IsDBNull(e.Value) Or IsNothing(e.Value) Then Exit Sub
+        Dim found() As DataRow = {}
+        If e.ColumnIndex = cUretici.Index Then found = tblUretici.Select("UreticiNo=" & e.Value.ToString)
+        If e.ColumnIndex = IlceDataGridViewTextBoxColumn.Index Then found = tblIlce.Select("IlceID=" & e.Value.ToString)
+        If found.Length = 0 Then Exit Sub
+        e.Value = found(0)(IIf(e.ColumnIndex = cUretici.Index, "AdiSoyadi", "Ilce"))
+        e.FormattingApplied = True
     End Sub
 
     Private Sub dgGecmis_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgGecmis.CellContentClick

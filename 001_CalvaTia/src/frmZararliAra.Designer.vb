@@ -600,8 +600,7 @@ Partial Class frmZararliAra
         Me.dgBitki.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.dgBitki.ColumnHeadersVisible = False
         Me.dgBitki.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.cBitki, Me.cBitkiID})
-        Me.dgBitki.DataMember = "tblBitki"
-        Me.dgBitki.DataSource = Me.dsIlac
+        Me.dgBitki.DataSource = Me.tblBitki
         Me.dgBitki.Location = New System.Drawing.Point(6, 293)
         Me.dgBitki.Name = "dgBitki"
         Me.dgBitki.ReadOnly = True

@@ -162,6 +162,10 @@ Public Class frmZararliAra
         myAdapter.SelectCommand.Parameters.AddWithValue("@Hastalik", Hastalik)
         myAdapter.SelectCommand.Parameters.AddWithValue("@Bitki", Bitki)
         myAdapter.Fill(tblIlac)
+        ' Mono makes the new rows' link cells without the column's "Reçete" text, so they show
+        ' nothing to click; setting the column's flag again hands it to them.
+        cEkle.UseColumnTextForLinkValue = False
+        cEkle.UseColumnTextForLinkValue = True
 
         lblIlacSayac.Text = "1 / " & tblIlac.Rows.Count.ToString
         ' Masking runs after Fill, on the in-memory rows only.
@@ -313,8 +317,8 @@ Public Class frmZararliAra
             frmUretici.ShowDialog()
             If frmMain.tblReceteUst.Rows.Count = 0 Then Exit Sub
         Else
-            'Etkili madde 8 den fazlaysa mesaj ver.
-            If frmMain.tblReceteAlt.Rows.Count > 8 Then
+            'Reçetede 8 etkili madde varsa mesaj ver.
+            If frmMain.tblReceteAlt.Rows.Count >= 8 Then
                 MsgBox("Reçeteye en fazla 8 etkili madde yazabilirsiniz. Maximum sayıya ulaştınız", MsgBoxStyle.Exclamation)
                 Exit Sub
             End If
@@ -345,7 +349,8 @@ Public Class frmZararliAra
             End If
 
             'Zararlı Kontrolu - varsa ekleme yoksa ekle.
-            FilterPara2 = "Hastalik='" & strHastalik & "'"
+            ' The header's pests are a list such as "A, B", so the pest is looked for among them.
+            FilterPara2 = "', ' + Hastalik + ',' LIKE '%, " & strHastalik & ",%'"
             foundRows = myReceteUstTable.Select(FilterPara2)
             If foundRows.GetUpperBound(0) = -1 Then
                 ' A new pest is appended to the first header row, e.g. "A" becomes "A, B".
