@@ -197,9 +197,7 @@ Public Class frmRecete
         myAdapter.SelectCommand.CommandText = "Select IlID,Il from tblIl"
         Me.tblIl.Clear()
         myAdapter.Fill(Me.tblIl)
-        ' The lists hold IlID as Byte and IlceID as Short; Mono finds a SelectedValue by Equals, so
-        ' the number is given in the same type.
-        Me.cbIl.SelectedValue = CByte(UserInfo.IlID)
+        Me.cbIl.SelectedValue = UserInfo.IlID
 
         '10 mart 2013
         cbIl_SelectedIndexChanged(Me, Nothing)
@@ -269,6 +267,6 @@ Public Class frmRecete
         myAdapter.SelectCommand.Parameters.AddWithValue("@IlID", Me.cbIl.SelectedValue)
         Me.tblIlce.Clear()
         myAdapter.Fill(Me.tblIlce)
-        Me.cbIlce.SelectedValue = CShort(UserInfo.IlceID)
+        Me.cbIlce.SelectedValue = UserInfo.IlceID
     End Sub
 End Class
