@@ -73,6 +73,11 @@ Public Class SearchTests
                        Dim main As CalvaTia.frmMain = StartMain()
                        Dim names As Func(Of String()) = Function() Column(main.dgListe, "AdiDataGridViewTextBoxColumn")
 
+                       ' The first entry of a list, picked after the start, filters too.
+                       Find(Of ComboBox)(main, "cbFirma").SelectedIndex = 0
+                       Assert.Equal({"Abamix 18 EC", "Kükürtsan 80 WG"}, names())
+                       Find(Of ComboBox)(main, "cbFirma").Text = ""
+
                        main.txtIlacAdi.Text = "del"
                        Assert.Equal({"Delta-Star 2.5 EC", "Deltaguard 25 EC"}, names())
                        Assert.Equal("1 / 2", Counter(main))

@@ -174,7 +174,8 @@ Partial Public Class frmMain
 
     Private Sub Ilac_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) _
         Handles cbGrubu.TextChanged, cbBitkiTuru.TextChanged, txtIlacAdi.TextChanged, cbFirma.TextChanged, _
-            txtAktifMadde.TextChanged, cbMaddeMiktari.TextChanged
+            txtAktifMadde.TextChanged, cbMaddeMiktari.TextChanged, _
+            cbGrubu.SelectedIndexChanged, cbBitkiTuru.SelectedIndexChanged, cbFirma.SelectedIndexChanged, cbMaddeMiktari.SelectedIndexChanged
 
         ' Runs a new database query on every keystroke or selection change in any search field on
         ' the medicine tab.
@@ -184,7 +185,8 @@ Partial Public Class frmMain
 
     Private Sub Zararli_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) _
         Handles cbGrubu2.TextChanged, cbBitkiTuru2.TextChanged, cbFirma2.TextChanged, _
-            txtZararli.TextChanged, txtAktifMadde2.TextChanged, txtLatince.TextChanged, cbMaddeMiktari2.TextChanged
+            txtZararli.TextChanged, txtAktifMadde2.TextChanged, txtLatince.TextChanged, cbMaddeMiktari2.TextChanged, _
+            cbGrubu2.SelectedIndexChanged, cbBitkiTuru2.SelectedIndexChanged, cbFirma2.SelectedIndexChanged, cbMaddeMiktari2.SelectedIndexChanged
 
         FindZararliDatas()
 
