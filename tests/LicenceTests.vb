@@ -73,27 +73,3 @@ Public Class LicenceTests
     End Sub
 
 End Class
-
-Friend Module MainMenu
-
-    ''' <summary>
-    ''' Clicks the item of the form's menu or toolbar that has this name, as the user does.
-    ''' </summary>
-    Friend Sub ClickItem(ByVal main As Form, ByVal name As String)
-        Dim items As New Queue(Of ToolStripItem)(main.Controls.OfType(Of ToolStrip)().SelectMany(Function(s) s.Items.Cast(Of ToolStripItem)))
-        Do
-            Dim item As ToolStripItem = items.Dequeue()
-            If item.Name = name Then
-                item.PerformClick()
-                Exit Sub
-            End If
-            ' Mono's Items.Find does not look into the drop-down menus.
-            If TypeOf item Is ToolStripDropDownItem Then
-                For Each child As ToolStripItem In CType(item, ToolStripDropDownItem).DropDownItems
-                    items.Enqueue(child)
-                Next
-            End If
-        Loop
-    End Sub
-
-End Module

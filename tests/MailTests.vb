@@ -27,9 +27,6 @@ Public Class MailTests
         File.Delete(mAttachment)
     End Sub
 
-    Private Shared Function Find(Of T As Control)(ByVal form As Form, ByVal name As String) As T
-        Return CType(form.Controls.Find(name, True)(0), T)
-    End Function
 
     ''' <summary>
     ''' The mail body that the form sends (its own PrepareMail).

@@ -26,9 +26,6 @@ Public Class PrescriptionTests
         End Get
     End Property
 
-    Private Shared Function Find(Of T As Control)(ByVal parent As Control, ByVal name As String) As T
-        Return CType(parent.Controls.Find(name, True)(0), T)
-    End Function
 
     ''' <summary>
     ''' Raises a grid's cell event (OnCellClick, OnCellContentClick, OnCellDoubleClick) on a row

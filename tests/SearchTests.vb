@@ -29,18 +29,12 @@ Public Class SearchTests
     ''' <summary>
     ''' Shows the main form, closes the trial notice and waits until the start-up work is done.
     ''' </summary>
-    Private Shared Function StartMain() As CalvaTia.frmMain
-        Dim main As CalvaTia.frmMain = CalvaTia.My.MyProject.Forms.frmMain
+    Private Shared Function StartMainPastTheNotice() As CalvaTia.frmMain
         Using answers As New DialogAnswers(DialogResult.Cancel)
-            main.Show()
-            PumpUntil(Function() main.tmrWebUyelik.Enabled)
+            Return Support.StartMain()
         End Using
-        Return main
     End Function
 
-    Private Shared Function Find(Of T As Control)(ByVal parent As Control, ByVal name As String) As T
-        Return CType(parent.Controls.Find(name, True)(0), T)
-    End Function
 
     ''' <summary>
     ''' Raises a control's event as the user's mouse or key would, through its protected On method.
@@ -70,7 +64,7 @@ Public Class SearchTests
     <Fact>
     Public Sub Product_filters_narrow_the_list_and_the_counter_follows()
         OnUiThread(Sub()
-                       Dim main As CalvaTia.frmMain = StartMain()
+                       Dim main As CalvaTia.frmMain = StartMainPastTheNotice()
                        Dim names As Func(Of String()) = Function() Column(main.dgListe, "AdiDataGridViewTextBoxColumn")
 
                        ' The first entry of a list, picked after the start, filters too.
@@ -111,7 +105,7 @@ Public Class SearchTests
     <Fact>
     Public Sub Product_details_show_equivalents_labels_the_crop_tree_and_a_pest_picture()
         OnUiThread(Sub()
-                       Dim main As CalvaTia.frmMain = StartMain()
+                       Dim main As CalvaTia.frmMain = StartMainPastTheNotice()
                        Dim details As CalvaTia.frmIlarcAra = CalvaTia.My.MyProject.Forms.frmIlarcAra
                        Dim equivalents As DataGridView = Find(Of DataGridView)(details, "dgMuadil")
                        ' The start shows the eighth product, whose active substance is banned.
@@ -155,7 +149,7 @@ Public Class SearchTests
     <Fact>
     Public Sub Pest_filters_narrow_the_crop_and_pest_list()
         OnUiThread(Sub()
-                       Dim main As CalvaTia.frmMain = StartMain()
+                       Dim main As CalvaTia.frmMain = StartMainPastTheNotice()
                        main.tcMain.SelectTab(1)
                        Dim pests As Func(Of String()) = Function() Column(Find(Of DataGridView)(main, "dgZararli"), "HastalikBilgiDataGridViewTextBoxColumn")
                        Assert.Equal(14, pests().Length)
@@ -190,7 +184,7 @@ Public Class SearchTests
     <Fact>
     Public Sub Pest_details_show_products_pictures_the_document_and_the_other_crops()
         OnUiThread(Sub()
-                       Dim main As CalvaTia.frmMain = StartMain()
+                       Dim main As CalvaTia.frmMain = StartMainPastTheNotice()
                        main.tcMain.SelectTab(1)
                        Dim details As CalvaTia.frmZararliAra = CalvaTia.My.MyProject.Forms.frmZararliAra
                        Dim products As DataGridView = Find(Of DataGridView)(details, "dgMuadil")
@@ -239,7 +233,7 @@ Public Class SearchTests
     <Fact>
     Public Sub A_double_click_on_a_product_name_takes_it_to_the_product_tab()
         OnUiThread(Sub()
-                       Dim main As CalvaTia.frmMain = StartMain()
+                       Dim main As CalvaTia.frmMain = StartMainPastTheNotice()
                        main.tcMain.SelectTab(1)
                        Dim details As CalvaTia.frmZararliAra = CalvaTia.My.MyProject.Forms.frmZararliAra
                        details.FindZararli("Karaleke", "Elma")
@@ -256,7 +250,7 @@ Public Class SearchTests
     <Fact>
     Public Sub The_pickers_fill_the_tab_that_opened_them()
         OnUiThread(Sub()
-                       Dim main As CalvaTia.frmMain = StartMain()
+                       Dim main As CalvaTia.frmMain = StartMainPastTheNotice()
                        Dim rows As New List(Of Integer)
                        Dim pick As Action(Of Form) = Sub(f)
                                                          Dim picker As CalvaTia.frmEtkiliMaddeler = CType(f, CalvaTia.frmEtkiliMaddeler)
@@ -316,7 +310,7 @@ Public Class SearchTests
     <Fact>
     Public Sub The_pest_grid_links_open_the_ban_the_note_the_formulation_the_firm_and_the_label()
         OnUiThread(Sub()
-                       Dim main As CalvaTia.frmMain = StartMain()
+                       Dim main As CalvaTia.frmMain = StartMainPastTheNotice()
                        main.tcMain.SelectTab(1)
                        Dim details As CalvaTia.frmZararliAra = CalvaTia.My.MyProject.Forms.frmZararliAra
                        Dim products As DataGridView = Find(Of DataGridView)(details, "dgMuadil")
@@ -380,7 +374,7 @@ Public Class SearchTests
     <Fact>
     Public Sub The_product_links_open_the_ban_the_firm_and_the_label_of_the_shown_product()
         OnUiThread(Sub()
-                       Dim main As CalvaTia.frmMain = StartMain()
+                       Dim main As CalvaTia.frmMain = StartMainPastTheNotice()
                        Dim details As CalvaTia.frmIlarcAra = CalvaTia.My.MyProject.Forms.frmIlarcAra
                        Dim equivalents As DataGridView = Find(Of DataGridView)(details, "dgMuadil")
                        Dim escaped As New List(Of Boolean), seen As New List(Of String)
@@ -414,7 +408,7 @@ Public Class SearchTests
             Execute("INSERT INTO tblIlac (IlacID, Adi, RuhsatAnaID, EtkiliMaddeID, MaddeMiktari, FormulasyonID, FirmaID, TipiID) VALUES (" & id & ", 'Mankozan " & id & " WP', 3, 3, '%80', 3, 1, 2)")
         Next
         OnUiThread(Sub()
-                       Dim main As CalvaTia.frmMain = StartMain()
+                       Dim main As CalvaTia.frmMain = StartMainPastTheNotice()
                        main.tcMain.SelectTab(1)
                        Dim details As CalvaTia.frmZararliAra = CalvaTia.My.MyProject.Forms.frmZararliAra
                        Dim products As DataGridView = Find(Of DataGridView)(details, "dgMuadil")
@@ -444,7 +438,7 @@ Public Class SearchTests
         Environment.SetEnvironmentVariable("PATH", desktop & ":" & searchPath)
         Try
             OnUiThread(Sub()
-                           Dim main As CalvaTia.frmMain = StartMain()
+                           Dim main As CalvaTia.frmMain = StartMainPastTheNotice()
                            main.tsmElma.PerformClick()
                            main.tsbYardim.PerformClick()
                            main.tcMain.SelectTab(1)

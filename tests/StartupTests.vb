@@ -12,16 +12,6 @@ Public Class StartupTests
         If Directory.Exists(Path.Combine(Folder, "Images")) Then Directory.Delete(Path.Combine(Folder, "Images"), True)
     End Sub
 
-    ''' <summary>
-    ''' Shows the main form and waits until tmrInitalize has done the start-up work.
-    ''' </summary>
-    Private Function StartMain() As CalvaTia.frmMain
-        Dim main As CalvaTia.frmMain = CalvaTia.My.MyProject.Forms.frmMain
-        main.Show()
-        PumpUntil(Function() main.tmrWebUyelik.Enabled)
-        Return main
-    End Function
-
     Private Shared Function StatusText(ByVal main As CalvaTia.frmMain, ByVal name As String) As String
         Return main.ssMain.Items(name).Text
     End Function
@@ -85,6 +75,43 @@ Public Class StartupTests
     End Sub
 
     <Fact>
+    Public Sub The_toolbar_and_menu_items_open_their_forms()
+        OnUiThread(Sub()
+                       Using answers As New DialogAnswers(DialogResult.Cancel, DialogResult.OK, DialogResult.Cancel)
+                           Dim main As CalvaTia.frmMain = StartMain()
+                           For Each item As String() In {({"tsbGorusler", "frmSendMail"}), ({"GörüşVeÖnerilerinizToolStripMenuItem", "frmSendMail"}),
+                                                        ({"tsbBilgiGonder", "frmBilgiGonder"}), ({"tsmResimveBilgi", "frmBilgiGonder"}),
+                                                        ({"tsbHakkinda", "frmHakkinda"}), ({"CalvaTia2009HakkındaToolStripMenuItem", "frmHakkinda"}),
+                                                        ({"ToolStripButton1", "frmSurumGecmisi"}), ({"tssVersion", "frmSurumGecmisi"}),
+                                                        ({"LisansSatınAlToolStripMenuItem", "frmMailOrder"})}
+                               ClickItem(main, item(0))
+                               Dim opened As Form = Application.OpenForms.Cast(Of Form).Single(Function(f) f.Name = item(1))
+                               Assert.True(opened.Visible, item(0))
+                               opened.Close()
+                           Next
+                           ClickItem(main, "FirmaVeYetkiBilgilerimToolStripMenuItem")
+                           Assert.Equal("İletişim Bilgileriniz", answers.Seen.Last)
+
+                           ClickItem(main, "ZararlıBilgisindenAraToolStripMenuItem")
+                           Assert.True(CalvaTia.My.MyProject.Forms.frmZararliAra.Visible)
+                           ClickItem(main, "İlaçBilgisindenAraToolStripMenuItem")
+                           Assert.True(CalvaTia.My.MyProject.Forms.frmIlarcAra.Visible)
+
+                           ClickItem(main, "tsbHakkinda")
+                           With CalvaTia.My.MyProject.Forms.frmHakkinda
+                               Assert.Equal({"CalvaTia", "Versiyon 1.0.0.5", "CalvaTia © 2014"}, {.lblBaslik.Text, .lblVersion.Text, .lblCopyright.Text})
+                               Assert.StartsWith("İnteraktif Zirai İlaç Bilgi Kaynağı", .lblAciklama.Text)
+                           End With
+                           Execute("Update tblSystem Set DatabaseVersion=2")
+                           ClickItem(main, "ToolStripButton1")
+                           With CalvaTia.My.MyProject.Forms.frmSurumGecmisi
+                               Assert.Equal({"Program versiyonu : 1.0.0.5", "Veritabanı versiyonu : D.2"}, {.lblVersion.Text, .lblDatabase.Text})
+                           End With
+                       End Using
+                   End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Closing_asks_and_after_yes_compacts_the_database()
         Dim database As String = Path.Combine(Folder, "Data/Database.dat")
         Execute("CREATE TABLE tblBos (Veri nvarchar(4000))")
@@ -100,7 +127,7 @@ Public Class StartupTests
                            main.Close()
                            Assert.True(main.Visible)
                            answers.Add(DialogResult.Yes)
-                           main.Close()
+                           ClickItem(main, "ProgramdanÇıkışToolStripMenuItem")
                            Assert.Equal("Programdan çıkmak istediğinize emin misiniz?", answers.Seen.Last)
                            Assert.True(CalvaTia.My.MyProject.Forms.frmWait.Visible)
                        End Using

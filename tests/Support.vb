@@ -82,6 +82,40 @@ Friend Module Support
         End While
     End Sub
 
+    Friend Function Find(Of T As Control)(ByVal parent As Control, ByVal name As String) As T
+        Return CType(parent.Controls.Find(name, True)(0), T)
+    End Function
+
+    ''' <summary>
+    ''' Clicks the item of the form's menu or toolbar that has this name, as the user does.
+    ''' </summary>
+    Friend Sub ClickItem(ByVal main As Form, ByVal name As String)
+        Dim items As New Queue(Of ToolStripItem)(main.Controls.OfType(Of ToolStrip)().SelectMany(Function(s) s.Items.Cast(Of ToolStripItem)))
+        Do
+            Dim item As ToolStripItem = items.Dequeue()
+            If item.Name = name Then
+                item.PerformClick()
+                Exit Sub
+            End If
+            ' Mono's Items.Find does not look into the drop-down menus.
+            If TypeOf item Is ToolStripDropDownItem Then
+                For Each child As ToolStripItem In CType(item, ToolStripDropDownItem).DropDownItems
+                    items.Enqueue(child)
+                Next
+            End If
+        Loop
+    End Sub
+
+    ''' <summary>
+    ''' Shows the main form and waits until tmrInitalize has done the start-up work.
+    ''' </summary>
+    Friend Function StartMain() As CalvaTia.frmMain
+        Dim main As CalvaTia.frmMain = CalvaTia.My.MyProject.Forms.frmMain
+        main.Show()
+        PumpUntil(Function() main.tmrWebUyelik.Enabled)
+        Return main
+    End Function
+
 End Module
 
 ''' <summary>
