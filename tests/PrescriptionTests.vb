@@ -123,7 +123,7 @@ Public Class PrescriptionTests
 #Region "Choosing the grower"
 
     <Fact>
-    Public Sub FirstProductOpensTheGrowerFormAndARegisteredGrowerMakesTheHeader()
+    Public Sub First_product_opens_the_grower_form_and_a_registered_grower_makes_the_header()
         OnUiThread(
             Sub()
                 Using answers As New DialogAnswers(DialogResult.Yes, DialogResult.Yes,
@@ -154,7 +154,7 @@ Public Class PrescriptionTests
     End Sub
 
     <Fact>
-    Public Sub GrowerButtonAsksWhileAPrescriptionIsUnderWayThenTakesANewGrower()
+    Public Sub Grower_button_asks_while_a_prescription_is_under_way_then_takes_a_new_grower()
         OnUiThread(
             Sub()
                 StartPrescription(1, "Mehmet Yılmaz", "Elma", "Yaprak biti")
@@ -193,7 +193,7 @@ Public Class PrescriptionTests
 #Region "Adding products"
 
     <Fact>
-    Public Sub AddingRefusesATwinAnotherCropAndANinthLineAndListsEachPestOnce()
+    Public Sub Adding_refuses_a_twin_another_crop_and_a_ninth_line_and_lists_each_pest_once()
         OnUiThread(
             Sub()
                 StartPrescription(1, "Mehmet Yılmaz", "Elma", "Yaprak biti")
@@ -232,7 +232,7 @@ Public Class PrescriptionTests
     End Sub
 
     <Fact>
-    Public Sub HarvestIntervalWarnsForTheSameVillageWithinTheInterval()
+    Public Sub Harvest_interval_warns_for_the_same_village_within_the_interval()
         SavePrescription(1, Now.AddDays(-2), 2, 3301, "Atalar", "Elma", "Yaprak biti", 1, "25 g/l", 1)
         SavePrescription(2, Now.AddDays(-20), 2, 3301, "Atalar", "Elma", "Yaprak biti", 2, "350 g/l", 2)
         SavePrescription(3, Now.AddDays(-2), 2, 3301, "Kuyucu", "Elma", "Karaleke", 3, "%80", 3)
@@ -261,7 +261,7 @@ Public Class PrescriptionTests
 #Region "Writing, saving and printing"
 
     <Fact>
-    Public Sub F5SavesANewGrowerWithTheNextNumberAndTheHeaderAndLines()
+    Public Sub F5_saves_a_new_grower_with_the_next_number_and_the_header_and_lines()
         OnUiThread(
             Sub()
                 StartPrescription(DBNull.Value, "Hasan Kurt", "Elma", "Yaprak biti, Karaleke")
@@ -295,7 +295,7 @@ Public Class PrescriptionTests
     End Sub
 
     <Fact>
-    Public Sub F6DeletesTheCurrentLineF4CancelsAndEscapeCloses()
+    Public Sub F6_deletes_the_current_line_F4_cancels_and_escape_closes()
         OnUiThread(
             Sub()
                 StartPrescription(1, "Mehmet Yılmaz", "Elma", "Yaprak biti")
@@ -338,7 +338,7 @@ Public Class PrescriptionTests
     End Sub
 
     <Fact>
-    Public Sub F9PrintsTheLastSavedPrescriptionIntoThePreview()
+    Public Sub F9_prints_the_last_saved_prescription_into_the_preview()
         OnUiThread(
             Sub()
                 StartPrescription(1, "Mehmet Yılmaz", "Elma", "Yaprak biti")
@@ -397,7 +397,7 @@ Public Class PrescriptionTests
     End Function
 
     <Fact>
-    Public Sub EachHistoryFilterNarrowsTheList()
+    Public Sub Each_history_filter_narrows_the_list()
         SaveHistory()
         OnUiThread(
             Sub()
@@ -432,7 +432,7 @@ Public Class PrescriptionTests
     End Sub
 
     <Fact>
-    Public Sub GrowerListHandsTheChosenGrowerToTheHistory()
+    Public Sub Grower_list_hands_the_chosen_grower_to_the_history()
         SaveHistory()
         OnUiThread(
             Sub()
@@ -461,7 +461,7 @@ Public Class PrescriptionTests
     End Sub
 
     <Fact>
-    Public Sub HistoryDeletesWithLinesSavesEditsAndPrintsAgain()
+    Public Sub History_deletes_with_lines_saves_edits_and_prints_again()
         SaveHistory()
         OnUiThread(
             Sub()
@@ -501,7 +501,7 @@ Public Class PrescriptionTests
     End Sub
 
     <Fact>
-    Public Sub DetailLinkOpensTheLinesToEditDeleteAndSave()
+    Public Sub Detail_link_opens_the_lines_to_edit_delete_and_save()
         SaveHistory()
         OnUiThread(
             Sub()
