@@ -68,7 +68,7 @@ Public Class MailTests
     End Function
 
     Private Shared Sub ClickLink(ByVal link As LinkLabel)
-        GetType(LinkLabel).GetMethod("OnLinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(link, {New LinkLabelLinkClickedEventArgs(link.Links(0))})
+        Raise(link, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(link.Links(0)))
     End Sub
 
     <Fact>

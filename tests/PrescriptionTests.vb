@@ -1,6 +1,5 @@
 ' Prescriptions: choosing the grower, adding products, writing, saving and printing them, and the
 ' prescription history with its grower list and detail form.
-Imports System.Reflection
 Imports System.Data.SqlServerCe
 Imports CalvaTia
 
@@ -33,8 +32,7 @@ Public Class PrescriptionTests
     ''' </summary>
     Private Shared Sub CellEvent(ByVal grid As DataGridView, ByVal method As String, ByVal column As DataGridViewColumn, ByVal row As Integer)
         grid.CurrentCell = grid(column.Index, row)
-        GetType(DataGridView).GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {GetType(DataGridViewCellEventArgs)}, Nothing) _
-            .Invoke(grid, {New DataGridViewCellEventArgs(column.Index, row)})
+        Raise(grid, method, New DataGridViewCellEventArgs(column.Index, row))
     End Sub
 
     ''' <summary>
@@ -43,7 +41,7 @@ Public Class PrescriptionTests
     ''' </summary>
     Private Shared Sub ToolButton(ByVal bar As ToolStrip, ByVal tag As String)
         Dim item As ToolStripItem = bar.Items.Cast(Of ToolStripItem).First(Function(i) CStr(i.Tag) = tag)
-        GetType(ToolStrip).GetMethod("OnItemClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(bar, {New ToolStripItemClickedEventArgs(item)})
+        Raise(bar, "OnItemClicked", New ToolStripItemClickedEventArgs(item))
     End Sub
 
     ''' <summary>
@@ -58,7 +56,7 @@ Public Class PrescriptionTests
     End Sub
 
     Private Shared Sub PressKey(ByVal f As Form, ByVal key As Keys)
-        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {New KeyEventArgs(key)})
+        Raise(f, "OnKeyDown", New KeyEventArgs(key))
     End Sub
 
     Private Shared Function Run(ByVal sql As String, ByVal ParamArray values() As Object) As Object
@@ -412,7 +410,7 @@ Public Class PrescriptionTests
                         Dim d As DateTimePicker = Find(Of DateTimePicker)(Forms.frmReceteRaporu, "dtTarih1")
                         d.Value = #3/12/2014 6:00:00 PM#
                         d.Checked = True
-                        GetType(Control).GetMethod("OnMouseUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(d, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+                        Raise(d, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
                     End Sub,
                     Sub()
                         Dim d As DateTimePicker = Find(Of DateTimePicker)(Forms.frmReceteRaporu, "dtTarih2")

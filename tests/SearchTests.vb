@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' Product and pest search, their detail forms, the pickers and the dialogs that the grid links
 ''' open, through frmMain as the program shows it.
@@ -35,13 +33,6 @@ Public Class SearchTests
         End Using
     End Function
 
-
-    ''' <summary>
-    ''' Raises a control's event as the user's mouse or key would, through its protected On method.
-    ''' </summary>
-    Private Shared Sub Raise(ByVal target As Object, ByVal method As String, ByVal args As EventArgs)
-        target.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {args.GetType()}, Nothing).Invoke(target, {args})
-    End Sub
 
     Private Shared Sub DoubleClick(ByVal grid As DataGridView, ByVal column As String, ByVal row As Integer)
         grid.CurrentCell = grid.Rows(row).Cells(column)

@@ -116,6 +116,13 @@ Friend Module Support
         Return main
     End Function
 
+    ''' <summary>
+    ''' Raises a control's event as the user's mouse or key would, through its protected On method.
+    ''' </summary>
+    Friend Sub Raise(ByVal target As Object, ByVal method As String, ByVal args As EventArgs)
+        target.GetType().GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {args.GetType()}, Nothing).Invoke(target, {args})
+    End Sub
+
 End Module
 
 ''' <summary>
