@@ -86,11 +86,15 @@ Public Class UpdateTests
     End Function
 
     <Fact>
-    Public Sub Runs_newer_scripts_resets_the_start_date_and_sorts_the_files()
+    Public Sub Runs_newer_scripts_in_order_resets_the_start_date_and_sorts_the_files()
         WriteRegistry("Oem2", "1234271512" & "0")
-        AddUpdate("001_Eski.sql", "UPDATE tblIlac SET Adi = 'Eski'")
+        ' Made in another order than their numbers; each script needs the one before it.
+        AddUpdate("004_Ek.sql", "UPDATE tblIlac SET Barkod = Barkod || '/004'")
+        AddUpdate("003_Ek.sql", "UPDATE tblIlac SET Barkod = Barkod || '/003'")
         AddUpdate("002_YeniKolon.sql", "ALTER TABLE tblIlac ADD Barkod nvarchar(20);" & vbCrLf & "UPDATE tblIlac SET Barkod = 'Ç-' || IlacID;")
+        AddUpdate("001_Eski.sql", "UPDATE tblIlac SET Adi = 'Eski'")
         AddUpdate("Kilavuz.pdf", "pdf")
+        AddUpdate("Rehber.html", "html")
         AddUpdate("Elma.ico", "ico")
         AddUpdate("Tanitim.swf", "swf")
         AddUpdate("Notlar.txt", "txt")
@@ -98,13 +102,13 @@ Public Class UpdateTests
         AddUpdate("Yardimci.exe", "exe")
         AddUpdate("UPDATE2.EXE", "updater")
 
-        RunUpdater(Function() File.Exists(Path.Combine(mProgram, "Documents/Kilavuz.pdf")) AndAlso File.Exists(Path.Combine(mProgram, "Images/Elma.ico")) _
+        RunUpdater(Function() File.Exists(Path.Combine(mProgram, "Documents/Kilavuz.pdf")) AndAlso File.Exists(Path.Combine(mProgram, "Documents/Rehber.html")) AndAlso File.Exists(Path.Combine(mProgram, "Images/Elma.ico")) _
                        AndAlso File.Exists(Path.Combine(mProgram, "Advert/Tanitim.swf")) AndAlso File.Exists(Path.Combine(mProgram, "Notlar.txt")) _
                        AndAlso File.Exists(Path.Combine(mProgram, "CalvaTia.exe")) AndAlso File.Exists(Path.Combine(mProgram, "Yardimci.exe")) _
                        AndAlso ReadRegistry("SD") IsNot Nothing)
 
-        Assert.Equal(2L, Query(DatabaseFile, "Select DatabaseVersion from tblSystem"))
-        Assert.Equal("Ç-3", Query(DatabaseFile, "Select Barkod from tblIlac Where IlacID=3"))
+        Assert.Equal(4L, Query(DatabaseFile, "Select DatabaseVersion from tblSystem"))
+        Assert.Equal("Ç-3/003/004", Query(DatabaseFile, "Select Barkod from tblIlac Where IlacID=3"))
         Assert.Equal(0L, Query(DatabaseFile, "Select count(*) from tblIlac Where Adi='Eski'"))
         Assert.Equal("program", File.ReadAllText(Path.Combine(mProgram, "CalvaTia.exe")))
         Assert.False(File.Exists(Path.Combine(mProgram, "UPDATE2.EXE")))
@@ -112,12 +116,12 @@ Public Class UpdateTests
     End Sub
 
     <Fact>
-    Public Sub A_newer_database_takes_the_prescriptions_and_growers_along()
+    Public Sub A_newer_database_with_growers_of_its_own_takes_the_prescriptions_and_growers_along()
         Using con As New SqlCeConnection("Data Source = '" & DatabaseFile & "';")
             con.Open()
             For Each sql As String In {"INSERT INTO tblUretici VALUES (7, 'Hatice Kaya', '34567890123', 'Osman', 'Kozan')",
                                        "INSERT INTO tblReceteUst (ReceteUstID, Tarih, UreticiNo, IlceID, MahalleKoy, Bitki, Hastalik, AraziMiktari) VALUES (4, '2026-12-01 10:00:00', 7, 103, 'Gedikli', 'Elma', 'Yaprak biti', '12')",
-                                       "INSERT INTO tblReceteAlt (ReceteAltID, ReceteUstID, EtkiliMaddeID, MaddeMiktari, FormulasyonID, KullanimDozu) VALUES (9, 4, 2, '350 g/l', 2, '20 ml/100 l su')"}
+                                       "INSERT INTO tblReceteAlt (ReceteAltID, ReceteUstID, EtkiliMaddeID, MaddeMiktari, FormulasyonID, KullanimDozu, Hasat) VALUES (9, 4, 2, '350 g/l', 2, '20 ml/100 l su', '14 gün')"}
                 Call New SqlCeCommand(sql, con).ExecuteNonQuery()
             Next
         End Using
@@ -125,7 +129,7 @@ Public Class UpdateTests
         File.Copy(Path.Combine(Folder, "Data/Database.sample"), newer)
         Using con As New SqlCeConnection("Data Source = '" & newer & "';")
             con.Open()
-            For Each sql As String In {"DELETE FROM tblUretici", "UPDATE tblSystem SET DatabaseVersion = 3", "INSERT INTO tblIlac (IlacID, Adi, RuhsatAnaID, EtkiliMaddeID, FormulasyonID, FirmaID, TipiID) VALUES (13, 'Yeni Ürün 10 EC', 1, 1, 1, 1, 1)"}
+            For Each sql As String In {"UPDATE tblSystem SET DatabaseVersion = 3", "INSERT INTO tblIlac (IlacID, Adi, RuhsatAnaID, EtkiliMaddeID, FormulasyonID, FirmaID, TipiID) VALUES (13, 'Yeni Ürün 10 EC', 1, 1, 1, 1, 1)"}
                 Call New SqlCeCommand(sql, con).ExecuteNonQuery()
             Next
         End Using
@@ -136,6 +140,7 @@ Public Class UpdateTests
         Assert.Equal("Hatice Kaya", Query(DatabaseFile, "Select AdiSoyadi from tblUretici Where UreticiNo=7"))
         Assert.Equal("Gedikli", Query(DatabaseFile, "Select MahalleKoy from tblReceteUst Where ReceteUstID=4"))
         Assert.Equal("20 ml/100 l su", Query(DatabaseFile, "Select KullanimDozu from tblReceteAlt Where ReceteAltID=9"))
+        Assert.Equal("14 gün", Query(DatabaseFile, "Select Hasat from tblReceteAlt Where ReceteAltID=9"))
     End Sub
 
 End Class

@@ -96,7 +96,7 @@ L1:
             myFile = Dir(UpdateDirector & "\" & "*.*", FileAttribute.Normal)
             While myFile <> ""
                 If myFile.Length > 3 Then
-                    Dim myFileType As String = UCase(myFile.Substring(myFile.Length - 3))
+                    Dim myFileType As String = UCase(System.IO.Path.GetExtension(myFile).TrimStart("."c))
                     Select Case myFileType
                         Case "EXE"
                             If myFile.Length > 7 Then
@@ -184,6 +184,8 @@ ContinueFor:
             sCmdTable.ExecuteNonQuery()
             sCmdTable.CommandText = "Delete from tblReceteAlt"
             sCmdTable.ExecuteNonQuery()
+            sCmdTable.CommandText = "Delete from tblUretici"
+            sCmdTable.ExecuteNonQuery()
 
             Dim myAdapterUstInsert As New SqlCeDataAdapter("Select * from tblReceteUst", mdbConBag)
             myAdapterUstInsert.Fill(mDataset, "tblReceteUstD")
@@ -257,6 +259,9 @@ ContinueFor:
                     mdRow("KullanimDozu") = mDataset.Tables("tblReceteAltS").Rows(i)("KullanimDozu")
                     mdRow("Uygulama") = mDataset.Tables("tblReceteAltS").Rows(i)("Uygulama")
                     mdRow("Toplam") = mDataset.Tables("tblReceteAltS").Rows(i)("Toplam")
+                    If mDataset.Tables("tblReceteAltD").Columns.Contains("Hasat") = True And mDataset.Tables("tblReceteAltS").Columns.Contains("Hasat") = True Then
+                        mdRow("Hasat") = mDataset.Tables("tblReceteAltS").Rows(i)("Hasat")
+                    End If
                     mDataset.Tables("tblReceteAltD").Rows.Add(mdRow)
                 Next
             End If
@@ -284,8 +289,14 @@ ContinueFor:
             dVersion = sCmdTable.ExecuteScalar
         End If
 
+        Dim sqlFiles As New List(Of String)
         myFile = Dir(UpdateDirector & "\" & "*.sql", FileAttribute.Normal)
         While myFile <> ""
+            sqlFiles.Add(myFile)
+            myFile = Dir()
+        End While
+        sqlFiles.Sort(StringComparer.Ordinal)
+        For Each myFile In sqlFiles
             If IsNumeric(myFile.Substring(0, 3)) = True Then
                 If CInt(myFile.Substring(0, 3)) > dVersion Then
                     sQ = System.IO.File.ReadAllText(UpdateDirector & "\" & myFile, System.Text.Encoding.GetEncoding(1254))
@@ -297,8 +308,7 @@ ContinueFor:
                     sCmdTable.ExecuteNonQuery()
                 End If
             End If
-            myFile = Dir()
-        End While
+        Next
     End Sub
 
     Sub Processes_KillByExE(ByVal kProcessID As String)
