@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Registering a licence number from the help menu (frmRegister). The numbers are made up, so
-''' the program refuses them and stays in its trial.
+''' the program refuses them.
 ''' </summary>
 Public Class LicenceTests
 
@@ -44,32 +44,38 @@ Public Class LicenceTests
         Assert.Equal(1, Microsoft.Win32.Registry.GetValue(ProgramKey, "Processing", Nothing))
     End Sub
 
+    ''' <summary>
+    ''' A made-up number, and one whose date can't be read (the check stops at it), are refused
+    ''' and taken back; the trial goes on.
+    ''' </summary>
     <Fact>
     Public Sub A_made_up_number_is_stored_checked_and_refused()
-        Dim seen As List(Of String) = Register("ABC", "DEF", "123", "456", "12340101010")
+        For Each oem2 As String In {"12340101010", "ABCDEFGHIJK"}
+            Dim seen As List(Of String) = Register("ABC", "DEF", "123", "456", oem2)
 
-        Assert.Equal({"Lisans Numarası Kaydı", "Girdiğiniz lisans numarası bu bilgisayar için geçerli değildir. Lütfen numarayı kontrol ediniz."}, seen)
-        AssertStillInTrial()
-        For Each name As String In {"Serial1", "Serial2", "Serial3", "Serial4", "Oem2"}
-            Assert.Equal("", Microsoft.Win32.Registry.GetValue(ProgramKey, name, ""))
+            Assert.Equal({"Lisans Numarası Kaydı", "Girdiğiniz lisans numarası bu bilgisayar için geçerli değildir. Lütfen numarayı kontrol ediniz."}, seen)
+            AssertStillInTrial()
+            For Each name As String In {"Serial1", "Serial2", "Serial3", "Serial4", "Oem2"}
+                Assert.Equal("", Microsoft.Win32.Registry.GetValue(ProgramKey, name, ""))
+            Next
+            CalvaTia.mdlMain.CheckLicence()
+            AssertStillInTrial()
         Next
     End Sub
 
     ''' <summary>
-    ''' A number dated more than a year ahead makes the check end the trial, and one whose date
-    ''' can't be read stops the check: refused, neither may end the trial or the next start.
+    ''' A number dated more than a year ahead is refused, and the check's verdict on it stands:
+    ''' the trial is ended.
     ''' </summary>
     <Fact>
-    Public Sub A_number_the_check_takes_as_forged_or_cant_read_leaves_the_trial_running()
-        For Each oem2 As String In {"12349901010", "ABCDEFGHIJK"}
-            Dim seen As List(Of String) = Register("ABC", "DEF", "123", "456", oem2)
+    Public Sub A_number_the_check_takes_as_forged_is_refused_and_ends_the_trial()
+        Dim seen As List(Of String) = Register("ABC", "DEF", "123", "456", "12349901010")
 
-            Assert.Equal(2, seen.Count)
-            Assert.StartsWith("Girdiğiniz lisans numarası", seen(1))
-            AssertStillInTrial()
-            CalvaTia.mdlMain.CheckLicence()
-            AssertStillInTrial()
-        Next
+        Assert.Equal("Girdiğiniz lisans numarası bu bilgisayar için geçerli değildir. Lütfen numarayı kontrol ediniz." & vbCrLf & "Deneme süreniz sona ermiştir.", seen(1))
+        Assert.False(CalvaTia.mdlMain.LicenceStatus.Licenced)
+        Assert.True(CalvaTia.mdlMain.LicenceStatus.Expired)
+        Assert.Equal(0, Microsoft.Win32.Registry.GetValue(ProgramKey, "Processing", Nothing))
+        Assert.Equal("", Microsoft.Win32.Registry.GetValue(ProgramKey, "Oem2", ""))
     End Sub
 
 End Class

@@ -81,13 +81,20 @@ Public Class StartupTests
                            Dim main As CalvaTia.frmMain = StartMain()
                            For Each item As String() In {({"tsbGorusler", "frmSendMail"}), ({"GörüşVeÖnerilerinizToolStripMenuItem", "frmSendMail"}),
                                                         ({"tsbBilgiGonder", "frmBilgiGonder"}), ({"tsmResimveBilgi", "frmBilgiGonder"}),
-                                                        ({"tsbHakkinda", "frmHakkinda"}), ({"CalvaTia2009HakkındaToolStripMenuItem", "frmHakkinda"}),
-                                                        ({"ToolStripButton1", "frmSurumGecmisi"}), ({"tssVersion", "frmSurumGecmisi"}),
+                                                        ({"tsbHakkinda", "frmHakkinda", "Kapat"}), ({"CalvaTia2009HakkındaToolStripMenuItem", "frmHakkinda", "Escape"}),
+                                                        ({"ToolStripButton1", "frmSurumGecmisi", "Escape"}), ({"tssVersion", "frmSurumGecmisi", "Kapat"}),
                                                         ({"LisansSatınAlToolStripMenuItem", "frmMailOrder"})}
                                ClickItem(main, item(0))
                                Dim opened As Form = Application.OpenForms.Cast(Of Form).Single(Function(f) f.Name = item(1))
                                Assert.True(opened.Visible, item(0))
-                               opened.Close()
+                               ' About and the version history close as their user closes them.
+                               Select Case item.Last
+                                   Case "Kapat" : Find(Of Button)(opened, "btnKapat").PerformClick()
+                                   Case "Escape" : Raise(opened, "ProcessDialogKey", Keys.Escape)
+                                   Case Else : opened.Close()
+                               End Select
+                               Pump(100)
+                               Assert.False(opened.Visible, item(0))
                            Next
                            ClickItem(main, "FirmaVeYetkiBilgilerimToolStripMenuItem")
                            Assert.Equal("İletişim Bilgileriniz", answers.Seen.Last)

@@ -117,9 +117,10 @@ Friend Module Support
     End Function
 
     ''' <summary>
-    ''' Raises a control's event as the user's mouse or key would, through its protected On method.
+    ''' Raises a control's event as the user's mouse or key would, through its protected On method
+    ''' (or the form's ProcessDialogKey, for a key that its buttons take).
     ''' </summary>
-    Friend Sub Raise(ByVal target As Object, ByVal method As String, ByVal args As EventArgs)
+    Friend Sub Raise(ByVal target As Object, ByVal method As String, ByVal args As Object)
         target.GetType().GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {args.GetType()}, Nothing).Invoke(target, {args})
     End Sub
 

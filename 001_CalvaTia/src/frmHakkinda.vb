@@ -7,4 +7,8 @@ Public Class frmHakkinda
         lblAciklama.Text = My.Application.Info.Description
     End Sub
 
+    Private Sub btnKapat_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnKapat.Click
+        Me.Close()
+    End Sub
+
 End Class

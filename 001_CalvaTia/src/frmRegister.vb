@@ -11,14 +11,13 @@ Public Class frmRegister
     End Sub
 
     ''' <summary>
-    ''' Stores the number and checks it. CheckLicence ends the trial (Processing 0) for a number
-    ''' dated more than a year ahead and stops at a date it cannot read, so a refused number is
-    ''' taken back with Processing, and the trial goes on as it was.
+    ''' Stores the number and checks it. A refused number is taken back and checked again: the
+    ''' trial goes on, unless the check has ended it (Processing 0) for a number dated more than
+    ''' a year ahead.
     ''' </summary>
     Private Sub btnKaydet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnKaydet.Click
         Dim mParts() As String = {txtSerial1.Text, txtSerial2.Text, txtSerial3.Text, txtSerial4.Text, txtOem2.Text}
         Dim mOld(4) As String
-        Dim mProcessing As Object = My.Computer.Registry.GetValue(glbProgramRegistry, "Processing", Nothing)
         For i As Integer = 0 To 4
             mOld(i) = My.Computer.Registry.GetValue(glbProgramRegistry, mValueNames(i), "")
             My.Computer.Registry.SetValue(glbProgramRegistry, mValueNames(i), mParts(i).Trim)
@@ -37,9 +36,8 @@ Public Class frmRegister
             For i As Integer = 0 To 4
                 My.Computer.Registry.SetValue(glbProgramRegistry, mValueNames(i), mOld(i))
             Next
-            If mProcessing IsNot Nothing Then My.Computer.Registry.SetValue(glbProgramRegistry, "Processing", mProcessing, Microsoft.Win32.RegistryValueKind.DWord)
             CheckLicence()
-            MsgBox("Girdiğiniz lisans numarası bu bilgisayar için geçerli değildir. Lütfen numarayı kontrol ediniz.", MsgBoxStyle.Exclamation, Me.Text)
+            MsgBox("Girdiğiniz lisans numarası bu bilgisayar için geçerli değildir. Lütfen numarayı kontrol ediniz." & IIf(LicenceStatus.Expired, vbCrLf & "Deneme süreniz sona ermiştir.", ""), MsgBoxStyle.Exclamation, Me.Text)
         End If
     End Sub
 

@@ -9,4 +9,8 @@ Public Class frmSurumGecmisi
         lblDatabase.Text = String.Format("Veritabanı versiyonu : D.{0}", oCmd.ExecuteScalar)
     End Sub
 
+    Private Sub btnKapat_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnKapat.Click
+        Me.Close()
+    End Sub
+
 End Class
