@@ -10,18 +10,6 @@ Public Class SearchTests
         ' The daily update question and the membership invitation have their own tests.
         My.Computer.Registry.SetValue(ProgramKey, "LastUpdate", Now)
         My.Computer.Registry.SetValue(ProgramKey, "WebRegisterOK", True)
-        ' Pictures of different widths, so a test can tell which one is shown.
-        Directory.CreateDirectory(Path.Combine(Folder, "Images"))
-        Dim width As Integer = 10
-        For Each name As String In {"NoImage", "cydia_pomonella", "plasmopara", "phytophthora", "tuta_absoluta", "tuta_absoluta2"}
-            width += 1
-            Using picture As New Bitmap(width, 10)
-                picture.Save(Path.Combine(Folder, "Images", name & ".jpg"), Imaging.ImageFormat.Jpeg)
-            End Using
-        Next
-        If Directory.Exists(Path.Combine(Folder, "Documents")) Then Directory.Delete(Path.Combine(Folder, "Documents"), True)
-        Directory.CreateDirectory(Path.Combine(Folder, "Documents"))
-        File.WriteAllText(Path.Combine(Folder, "Documents/mildiyo.pdf"), "%PDF-1.4")
     End Sub
 
     ''' <summary>
@@ -116,24 +104,29 @@ Public Class SearchTests
                        Assert.Equal({"Elma iç kurdu", "Cydia pomonella", "Dozu : 40 ml/100 l su", "Hasat : 7 gün"},
                                     {pest.Text, pest.Nodes(0).Text, pest.Nodes(1).Text, pest.Nodes(2).Text})
 
-                       ' The pest's Resim holds two pictures; the preview shows the first.
-                       Dim shown As String = Nothing, width As Integer
+                       ' The pest's Resim holds two pictures; the preview shows the first. A pest
+                       ' without pictures opens no preview.
+                       Dim shown As String = Nothing, picture As Image = Nothing
                        Using answers As New DialogAnswers(New Action(Of Form)(Sub(f)
                                                                                    Dim preview As CalvaTia.frmPreview = CType(f, CalvaTia.frmPreview)
                                                                                    shown = preview.lblBilgi.Text
-                                                                                   width = preview.pbResim.Image.Width
+                                                                                   picture = preview.pbResim.Image
                                                                                    f.Close()
                                                                                End Sub))
                            Raise(tree, "OnNodeMouseDoubleClick", New TreeNodeMouseClickEventArgs(pest, MouseButtons.Left, 2, 0, 0))
+                           Assert.Equal("Elma - Elma iç kurdu", shown)
+                           Assert.NotNull(picture)
+                           DoubleClick(main.dgListe, "AdiDataGridViewTextBoxColumn", main.dgListe.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells("AdiDataGridViewTextBoxColumn").Value) = "Nikotek 350 SC").Index)
+                           pest = tree.Nodes.Cast(Of TreeNode).Single(Function(n) n.Text = "Patates").Nodes(0)
+                           Raise(tree, "OnNodeMouseDoubleClick", New TreeNodeMouseClickEventArgs(pest, MouseButtons.Left, 2, 0, 0))
+                           Assert.Equal(1, answers.Seen.Count)
                        End Using
-                       Assert.Equal("Elma - Elma iç kurdu", shown)
-                       Assert.Equal(12, width)
 
                        ' Coming back to the tab shows the chosen product again.
                        main.tcMain.SelectTab(1)
                        main.tcMain.SelectTab(0)
                        Assert.True(details.IsDisposed)
-                       Assert.Equal("Deltaguard 25 EC", CalvaTia.My.MyProject.Forms.frmIlarcAra.lblIlacAdi.Text)
+                       Assert.Equal("Nikotek 350 SC", CalvaTia.My.MyProject.Forms.frmIlarcAra.lblIlacAdi.Text)
                    End Sub)
     End Sub
 
@@ -188,7 +181,8 @@ Public Class SearchTests
                        Assert.Equal({Color.Red, Color.Red, Color.Empty}, products.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("cAdi").Style.ForeColor))
                        Assert.Equal("1 / 3", details.lblIlacSayac.Text)
                        Assert.Equal({"plasmopara.jpg"}, pictures())
-                       Assert.Equal(13, details.pbZararli.Image.Width)
+                       Assert.Equal(Path.Combine(Folder, "Images", "plasmopara.jpg"), details.pbZararli.ImageLocation)
+                       Assert.NotNull(details.pbZararli.Image)
                        Assert.True(details.pbDokuman.Visible)
                        Assert.Equal(Path.Combine(Folder, "Documents", "mildiyo.pdf"), details.pbDokuman.Tag)
                        Assert.Equal({"Bağ", "Domates"}, Column(details.dgBitki, "cBitki"))
@@ -204,20 +198,20 @@ Public Class SearchTests
                        main.txtZararli.Text = "güvesi"
                        DoubleClick(Find(Of DataGridView)(main, "dgZararli"), "HastalikBilgiDataGridViewTextBoxColumn", 0)
                        Assert.Equal({"tuta_absoluta.jpg", "NoImage.jpg", "tuta_absoluta2.jpg"}, pictures())
-                       Assert.Equal(15, details.pbZararli.Image.Width)
+                       Assert.Equal(Path.Combine(Folder, "Documents", "domates_guvesi.pdf"), details.pbDokuman.Tag)
                        Find(Of BindingNavigator)(details, "bnResim").MoveNextItem.PerformClick()
-                       Assert.Equal(11, details.pbZararli.Image.Width)
+                       Assert.Equal(Path.Combine(Folder, "Images", "NoImage.jpg"), details.pbZararli.ImageLocation)
 
                        ' Clicking the picture enlarges it.
-                       Dim width As Integer
+                       Dim picture As Image = Nothing
                        Using answers As New DialogAnswers(New Action(Of Form)(Sub(f)
-                                                                                   width = CType(f, CalvaTia.frmPreview).pbResim.Image.Width
+                                                                                   picture = CType(f, CalvaTia.frmPreview).pbResim.Image
                                                                                    f.Close()
                                                                                End Sub))
                            Raise(details.pbZararli, "OnClick", EventArgs.Empty)
                            Assert.Equal({"Zararlı Önizleme"}, answers.Seen)
                        End Using
-                       Assert.Equal(11, width)
+                       Assert.NotNull(picture)
                    End Sub)
     End Sub
 

@@ -9,7 +9,6 @@ Public Class StartupTests
         ' The daily update question and the membership invitation have their own tests.
         My.Computer.Registry.SetValue(ProgramKey, "LastUpdate", Now)
         My.Computer.Registry.SetValue(ProgramKey, "WebRegisterOK", True)
-        If Directory.Exists(Path.Combine(Folder, "Images")) Then Directory.Delete(Path.Combine(Folder, "Images"), True)
     End Sub
 
     Private Shared Function StatusText(ByVal main As CalvaTia.frmMain, ByVal name As String) As String
@@ -18,31 +17,35 @@ Public Class StartupTests
 
     <Fact>
     Public Sub Opens_the_main_window_with_the_lists_the_eighth_product_and_the_status_bar()
-        OnUiThread(Sub()
-                       Using answers As New DialogAnswers(DialogResult.Cancel, DialogResult.OK)
-                           Dim main As CalvaTia.frmMain = StartMain()
+        ' Without the pictures the start asks for an update.
+        Directory.Move(Path.Combine(Folder, "Images"), Path.Combine(Folder, "Images.away"))
+        Try
+            OnUiThread(Sub()
+                           Using answers As New DialogAnswers(DialogResult.Cancel, DialogResult.OK)
+                               Dim main As CalvaTia.frmMain = StartMain()
 
-                           Assert.Equal({"Programın deneme sürümünü kullanıyorsunuz. Deneme sürenizin bitmesine 20 gün kalmıştır.", "Hastalık ve zararlı resimleri yüklenmemiş. CalvaTia'nın güncelleme yapması gerekmektedir. Güvenlik duvarı uyarılarına 'izin ver' demelisiniz."},
-                                        {CalvaTia.My.MyProject.Forms.frmDemoStatus.lblDurum.Text, answers.Seen(1)})
-                           Assert.True(main.Enabled)
-                           Assert.Equal(12, main.tblIlac.Rows.Count)
-                           Assert.Equal(14, main.tblZararli.Rows.Count)
-                           Assert.Equal("Klorfos 48 EC", CalvaTia.My.MyProject.Forms.frmIlarcAra.lblIlacAdi.Text)
-                           Assert.Equal("Chlorpyrifos-ethyl 480 g/l", CalvaTia.My.MyProject.Forms.frmIlarcAra.lblAktifMadde.Text)
-                           Assert.Equal("D.1", main.tssDatabase.Text)
-                           Assert.Equal("Versiyon " & GetType(CalvaTia.frmMain).Assembly.GetName.Version.ToString, StatusText(main, "tssVersion"))
-                           Assert.Equal("99 deneme kullanımınız kalmıştır.", StatusText(main, "tssLisans"))
-                           Assert.Equal("1", My.Computer.Registry.GetValue(ProgramKey, "Counter", ""))
-                           Assert.StartsWith(Application.ExecutablePath & ":*:Enabled:", My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SYSTEM\CurrentControlSet\Services\SharedAccess\Parameters\FirewallPolicy\StandardProfile\AuthorizedApplications\List", Application.ExecutablePath, ""))
-                       End Using
-                   End Sub)
+                               Assert.Equal({"Programın deneme sürümünü kullanıyorsunuz. Deneme sürenizin bitmesine 20 gün kalmıştır.", "Hastalık ve zararlı resimleri yüklenmemiş. CalvaTia'nın güncelleme yapması gerekmektedir. Güvenlik duvarı uyarılarına 'izin ver' demelisiniz."},
+                                            {CalvaTia.My.MyProject.Forms.frmDemoStatus.lblDurum.Text, answers.Seen(1)})
+                               Assert.True(main.Enabled)
+                               Assert.Equal(12, main.tblIlac.Rows.Count)
+                               Assert.Equal(14, main.tblZararli.Rows.Count)
+                               Assert.Equal("Klorfos 48 EC", CalvaTia.My.MyProject.Forms.frmIlarcAra.lblIlacAdi.Text)
+                               Assert.Equal("Chlorpyrifos-ethyl 480 g/l", CalvaTia.My.MyProject.Forms.frmIlarcAra.lblAktifMadde.Text)
+                               Assert.Equal("D.1", main.tssDatabase.Text)
+                               Assert.Equal("Versiyon " & GetType(CalvaTia.frmMain).Assembly.GetName.Version.ToString, StatusText(main, "tssVersion"))
+                               Assert.Equal("99 deneme kullanımınız kalmıştır.", StatusText(main, "tssLisans"))
+                               Assert.Equal("1", My.Computer.Registry.GetValue(ProgramKey, "Counter", ""))
+                               Assert.StartsWith(Application.ExecutablePath & ":*:Enabled:", My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SYSTEM\CurrentControlSet\Services\SharedAccess\Parameters\FirewallPolicy\StandardProfile\AuthorizedApplications\List", Application.ExecutablePath, ""))
+                           End Using
+                       End Sub)
+        Finally
+            Directory.Move(Path.Combine(Folder, "Images.away"), Path.Combine(Folder, "Images"))
+        End Try
     End Sub
 
     <Fact>
     Public Sub Shows_the_institution_and_no_notice_when_the_pictures_are_there()
         My.Computer.Registry.SetValue(ProgramKey, "FirmaAdi", "Kozan Ziraat Odası")
-        Directory.CreateDirectory(Path.Combine(Folder, "Images"))
-        File.WriteAllText(Path.Combine(Folder, "Images/NoImage.jpg"), "")
         OnUiThread(Sub()
                        Using answers As New DialogAnswers(DialogResult.Cancel)
                            Dim main As CalvaTia.frmMain = StartMain()
@@ -60,7 +63,7 @@ Public Class StartupTests
             Execute("INSERT INTO tblIlac (IlacID, Adi, RuhsatAnaID, EtkiliMaddeID, MaddeMiktari, FormulasyonID, FirmaID, TipiID) VALUES (" & id & ", 'Klorsan " & id & " EC', 6, 6, '480 g/l', 1, 1, 1)")
         Next
         OnUiThread(Sub()
-                       Using answers As New DialogAnswers(DialogResult.Cancel, DialogResult.OK)
+                       Using answers As New DialogAnswers(DialogResult.Cancel)
                            Dim main As CalvaTia.frmMain = StartMain()
                            Dim details As CalvaTia.frmIlarcAra = CalvaTia.My.MyProject.Forms.frmIlarcAra
                            Dim equivalents As DataGridView = CType(details.Controls.Find("dgMuadil", True)(0), DataGridView)
@@ -77,7 +80,7 @@ Public Class StartupTests
     <Fact>
     Public Sub The_toolbar_and_menu_items_open_their_forms()
         OnUiThread(Sub()
-                       Using answers As New DialogAnswers(DialogResult.Cancel, DialogResult.OK, DialogResult.Cancel)
+                       Using answers As New DialogAnswers(DialogResult.Cancel, DialogResult.Cancel)
                            Dim main As CalvaTia.frmMain = StartMain()
                            For Each item As String() In {({"tsbGorusler", "frmSendMail"}), ({"GörüşVeÖnerilerinizToolStripMenuItem", "frmSendMail"}),
                                                         ({"tsbBilgiGonder", "frmBilgiGonder"}), ({"tsmResimveBilgi", "frmBilgiGonder"}),
@@ -128,7 +131,7 @@ Public Class StartupTests
         Execute("DROP TABLE tblBos")
         Dim before As Long = New FileInfo(database).Length
         OnUiThread(Sub()
-                       Using answers As New DialogAnswers(DialogResult.Cancel, DialogResult.OK)
+                       Using answers As New DialogAnswers(DialogResult.Cancel)
                            Dim main As CalvaTia.frmMain = StartMain()
                            answers.Add(DialogResult.No)
                            main.Close()

@@ -61,18 +61,18 @@ INSERT INTO tblRuhsat VALUES
     (3, 1, 1, '25 g/l', 'Domates', 'Domates güvesi', 'Tuta absoluta', '50 ml/100 l su', '3 gün', 'tuta_absoluta.jpg||tuta_absoluta2.jpg', 'domates_guvesi.pdf', 'Arılara zehirlidir; çiçeklenme döneminde uygulanmamalıdır.'),
     (4, 2, 2, '350 g/l', 'Elma', 'Yaprak biti', 'Aphis pomi', '20 ml/100 l su', '14 gün', 'aphis_pomi.jpg', '', ''),
     (5, 2, 2, '350 g/l', 'Hıyar', 'Beyazsinek', 'Trialeurodes vaporariorum', '50 ml/100 l su', '3 gün', 'trialeurodes.jpg', '', ''),
-    (6, 2, 2, '350 g/l', 'Patates', 'Patates böceği', 'Leptinotarsa decemlineata', '30 ml/da', '21 gün', '', '', ''),
+    (6, 2, 2, '350 g/l', 'Patates', 'Patates böceği', 'Leptinotarsa decemlineata', '30 ml/da', '21 gün', NULL, '', ''),
     (7, 3, 3, '%80', 'Bağ', 'Mildiyö', 'Plasmopara viticola', '250 g/100 l su', '21 gün', 'plasmopara.jpg', 'mildiyo.pdf', ''),
     (8, 3, 3, '%80', 'Domates', 'Mildiyö', 'Phytophthora infestans', '250 g/100 l su', '7 gün', 'phytophthora.jpg', '', ''),
     (9, 3, 3, '%80', 'Elma', 'Karaleke', 'Venturia inaequalis', '200 g/100 l su', '30 gün', 'venturia.jpg', '', ''),
     (10, 4, 4, '18 g/l', 'Domates', 'Kırmızı örümcek', 'Tetranychus urticae', '50 ml/100 l su', '3 gün', 'tetranychus.jpg', '', ''),
     (11, 4, 4, '18 g/l', 'Turunçgiller', 'Kırmızı örümcek', 'Tetranychus urticae', '40 ml/100 l su', '7 gün', 'tetranychus.jpg', '', ''),
     (12, 5, 5, '%50', 'Bağ', 'Mildiyö', 'Plasmopara viticola', '300 g/100 l su', '14 gün', 'plasmopara.jpg', 'mildiyo.pdf', ''),
-    (13, 5, 5, '%50', 'Turunçgiller', 'Uçkurutan', 'Phoma tracheiphila', '400 g/100 l su', '14 gün', '', '', ''),
-    (14, 6, 6, '480 g/l', 'Elma', 'Elma iç kurdu', 'Cydia pomonella', '150 ml/100 l su', '21 gün', 'cydia_pomonella.jpg', '', ''),
+    (13, 5, 5, '%50', 'Turunçgiller', 'Uçkurutan', 'Phoma tracheiphila', '400 g/100 l su', '14 gün', NULL, '', ''),
+    (14, 6, 6, '480 g/l', 'Elma', 'Elma iç kurdu', 'Cydia pomonella', '150 ml/100 l su', '21 gün', 'cydia_pomonella.jpg|cydia_pomonella2.jpg', 'elma_ic_kurdu.pdf', ''),
     (15, 7, 7, '%80', 'Bağ', 'Külleme', 'Erysiphe necator', '300 g/100 l su', '3 gün', 'erysiphe.jpg', '', ''),
-    (16, 7, 7, '%80', 'Hıyar', 'Külleme', 'Sphaerotheca fuliginea', '200 g/100 l su', '1 gün', '', '', ''),
-    (17, 8, 8, '360 g/l', 'Bağ', 'Tek yıllık yabancı otlar', 'Amaranthus retroflexus', '300 ml/da', '-', '', '', '');
+    (16, 7, 7, '%80', 'Hıyar', 'Külleme', 'Sphaerotheca fuliginea', '200 g/100 l su', '1 gün', NULL, '', ''),
+    (17, 8, 8, '360 g/l', 'Bağ', 'Tek yıllık yabancı otlar', 'Amaranthus retroflexus', '300 ml/da', '-', NULL, '', '');
 INSERT INTO tblIlac VALUES
     (1, 'Deltaguard 25 EC', 1, 1, '25 g/l', 1, 1, 1, 1, 1, 'Kontakt ve mide zehiri', 'ZR-01-2009', 1, NULL),
     (2, 'Delta-Star 2.5 EC', 1, 1, '25 g/l', 1, 2, 1, 1, 1, 'Kontakt ve mide zehiri', 'ZR-02-2011', 0, NULL),
