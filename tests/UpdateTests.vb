@@ -115,8 +115,36 @@ Public Class UpdateTests
         Assert.Equal([Update].mdlMain.CreateDateFormat(New Date(2026, 12, 15)), ReadRegistry("SD"))
     End Sub
 
+    ''' <summary>
+    ''' Whether Update.exe shows a window whose title matches the pattern; with answer, its
+    ''' default button is pressed (xdotool).
+    ''' </summary>
+    Private Shared Function Shows(ByVal title As String, Optional ByVal answer As Boolean = False) As Boolean
+        Dim window As String = Xdotool("search --name """ & title & """").Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).FirstOrDefault()
+        If window Is Nothing Then Return False
+        If answer Then Xdotool("windowfocus " & window & " key Return")
+        Return True
+    End Function
+
+    Private Shared Function Xdotool(ByVal args As String) As String
+        Using p As Process = Process.Start(New ProcessStartInfo("xdotool", args) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+            Dim output As String = p.StandardOutput.ReadToEnd()
+            p.WaitForExit()
+            Return output
+        End Using
+    End Function
+
     <Fact>
-    Public Sub A_newer_database_with_growers_of_its_own_takes_the_prescriptions_and_growers_along()
+    Public Sub A_missing_database_is_reported_as_not_found()
+        File.Delete(DatabaseFile)
+        RunUpdater(Function() Shows("^Cs JalveRio .*ncelleme$"))
+    End Sub
+
+    ''' <summary>
+    ''' A grower with a prescription in the user's database, and a newer 003Database.dat made by
+    ''' the statements.
+    ''' </summary>
+    Private Sub AddRecordsAndNewerDatabase(ByVal ParamArray newer() As String)
         Using con As New SqlCeConnection("Data Source = '" & DatabaseFile & "';")
             con.Open()
             For Each sql As String In {"INSERT INTO tblUretici VALUES (7, 'Hatice Kaya', '34567890123', 'Osman', 'Kozan')",
@@ -125,14 +153,19 @@ Public Class UpdateTests
                 Call New SqlCeCommand(sql, con).ExecuteNonQuery()
             Next
         End Using
-        Dim newer As String = Path.Combine(mProgram, "Updates/003Database.dat")
-        File.Copy(Path.Combine(Folder, "Data/Database.sample"), newer)
-        Using con As New SqlCeConnection("Data Source = '" & newer & "';")
+        Dim file As String = Path.Combine(mProgram, "Updates/003Database.dat")
+        IO.File.Copy(Path.Combine(Folder, "Data/Database.sample"), file)
+        Using con As New SqlCeConnection("Data Source = '" & file & "';")
             con.Open()
-            For Each sql As String In {"UPDATE tblSystem SET DatabaseVersion = 3", "INSERT INTO tblIlac (IlacID, Adi, RuhsatAnaID, EtkiliMaddeID, FormulasyonID, FirmaID, TipiID) VALUES (13, 'Yeni Ürün 10 EC', 1, 1, 1, 1, 1)"}
+            For Each sql As String In newer
                 Call New SqlCeCommand(sql, con).ExecuteNonQuery()
             Next
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub A_newer_database_with_growers_of_its_own_takes_the_prescriptions_and_growers_along()
+        AddRecordsAndNewerDatabase("UPDATE tblSystem SET DatabaseVersion = 3", "INSERT INTO tblIlac (IlacID, Adi, RuhsatAnaID, EtkiliMaddeID, FormulasyonID, FirmaID, TipiID) VALUES (13, 'Yeni Ürün 10 EC', 1, 1, 1, 1, 1)")
 
         RunUpdater(Function() CLng(Query(DatabaseFile, "Select DatabaseVersion from tblSystem")) = 3)
 
@@ -141,6 +174,17 @@ Public Class UpdateTests
         Assert.Equal("Gedikli", Query(DatabaseFile, "Select MahalleKoy from tblReceteUst Where ReceteUstID=4"))
         Assert.Equal("20 ml/100 l su", Query(DatabaseFile, "Select KullanimDozu from tblReceteAlt Where ReceteAltID=9"))
         Assert.Equal("14 gün", Query(DatabaseFile, "Select Hasat from tblReceteAlt Where ReceteAltID=9"))
+    End Sub
+
+    <Fact>
+    Public Sub A_newer_database_that_cannot_take_the_prescriptions_leaves_the_users_database()
+        AddRecordsAndNewerDatabase("UPDATE tblSystem SET DatabaseVersion = 3", "ALTER TABLE tblReceteAlt DROP COLUMN Toplam")
+
+        ' The error is shown; once it is answered, the update stops.
+        RunUpdater(Function() Shows("^Update$", True))
+
+        Assert.Equal(1L, Query(DatabaseFile, "Select DatabaseVersion from tblSystem"))
+        Assert.Equal("Hatice Kaya", Query(DatabaseFile, "Select AdiSoyadi from tblUretici Where UreticiNo=7"))
     End Sub
 
 End Class

@@ -46,10 +46,12 @@ Public Class frmMain
         GetSqlServerDatabases = True
         Exit Function
 L0:
+        ' The first error is cleared, so that L1 catches a failure of the old password too.
+        On Error GoTo -1
         On Error GoTo L1
         sConBag.ConnectionString = "Persist Security Info = False; Password='<DATABASE_PASSWORD_OLD>';Data Source = '" & DataPath & "Database.dat';"
         sConBag.Open()
-        Resume Next
+        GoTo 200
 L1:
         GetSqlServerDatabases = False
     End Function
@@ -270,12 +272,11 @@ ContinueFor:
             myAdapterAltInsert.Update(mDataset.Tables("tblReceteAltD"))
             myAdapterUstInsert.Update(mDataset.Tables("tblReceteUstD"))
 
+            ' An error goes to the caller, which shows it and does not copy the update database
+            ' over the user's records.
+        Finally
             sConBag.Close()
             mdbConBag.Close()
-        Catch ex As Exception
-            sConBag.Close()
-            mdbConBag.Close()
-            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -317,6 +318,7 @@ ContinueFor:
         For Each pProcess In pProcesses
             If UCase(pProcess.ProcessName) & ".EXE" = UCase(kProcessID) Then
                 pProcess.Kill()
+                pProcess.WaitForExit()
             End If
         Next
     End Sub
