@@ -36,13 +36,13 @@ Public Class MailTests
     End Function
 
     ''' <summary>
-    ''' The message's text with its base64 parts (body and attachments) decoded.
+    ''' The message's text with its base64 parts (body and attachments) decoded, as the reader sees them.
     ''' </summary>
     Private Shared Function Decoded(ByVal message As String) As String
         Dim text As New StringBuilder(message)
         For Each block As Match In Regex.Matches(message, "(?m)^(?:[A-Za-z0-9+/=]{4,}\r?\n)+")
             Try
-                text.AppendLine(Encoding.UTF8.GetString(Convert.FromBase64String(block.Value)))
+                text.AppendLine(WebUtility.HtmlDecode(Encoding.UTF8.GetString(Convert.FromBase64String(block.Value))))
             Catch ex As FormatException
             End Try
         Next
@@ -129,7 +129,7 @@ Public Class MailTests
     End Sub
 
     <Fact>
-    Public Sub Feedback_and_information_send_the_text_and_the_attachment_and_clear_them()
+    Public Sub Feedback_and_information_send_the_text_and_the_attachment_and_keep_them_when_it_fails()
         OnUiThread(Sub()
                        For Each form As Form In {CalvaTia.My.MyProject.Forms.frmSendMail, CType(CalvaTia.My.MyProject.Forms.frmBilgiGonder, Form)}
                            Using answers As New DialogAnswers(ChooseFile(mAttachment))
@@ -146,7 +146,7 @@ Public Class MailTests
                                Find(Of Button)(form, "btnGonder").PerformClick()
                                ' The form's own SMTP host is not reached from here.
                                Assert.Equal("Mailiniz gönderilemedi.", Find(Of Label)(form, "lblStatus").Text)
-                               Assert.Equal({"", "", ""}, {Find(Of TextBox)(form, "txtAciklama").Text, attach.Text, CStr(attach.Tag)})
+                               Assert.Equal({"Arama biraz daha hızlı olabilir.", Path.GetFileName(mAttachment), mAttachment}, {Find(Of TextBox)(form, "txtAciklama").Text, attach.Text, CStr(attach.Tag)})
                                Assert.Equal("Ali Veli Demir", Find(Of TextBox)(form, "txtAdiSoyadi").Text)
 
                                Assert.True(CalvaTia.mdlMain.SendMail(body, attachment, "127.0.0.1", "ali@tarim.example", "destek@sample.example", "", form.Text))

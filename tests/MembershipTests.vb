@@ -90,10 +90,13 @@ Public Class MembershipTests
                        Dim again As CalvaTia.frmIletisim = CalvaTia.My.MyProject.Forms.frmIletisim
                        again.Show()
                        Assert.Equal({"Mersin", "Tarsus"}, {again.cbIl.Text, again.cbIlce.Text})
+                       Assert.Equal("gizli1", again.txtSifre.Text)
                    End Sub)
         Assert.Equal("Ali Veli Demir|Demir Tarım Ltd|B-123", Scalar("Select AdiSoyadi + '|' + KurumAdi + '|' + BelgeNo from tblYetkili"))
-        Assert.Equal({"Ali Veli Demir", "ali@tarim.example", "gizli1", "33", "3301", "1"},
-                     {Saved("AdiSoyadi"), Saved("Email"), Saved("Sifre"), Saved("IlID"), Saved("IlceID"), Saved("ID")})
+        Assert.Equal({"Ali Veli Demir", "ali@tarim.example", "33", "3301", "1"},
+                     {Saved("AdiSoyadi"), Saved("Email"), Saved("IlID"), Saved("IlceID"), Saved("ID")})
+        ' The password is not kept readable.
+        Assert.DoesNotContain("gizli1", Saved("Sifre"))
         Assert.Equal("1", CalvaTia.mdlMain.UserInfo.ID)
         Assert.Equal({33, 3301}, {CalvaTia.mdlMain.UserInfo.IlID, CalvaTia.mdlMain.UserInfo.IlceID})
         Assert.Equal({"ali@tarim.example", "3301", "Demir Tarım Ltd"}, {Member("email"), Member("İlçeID"), Member("FirmaAdı")})

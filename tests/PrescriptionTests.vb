@@ -520,15 +520,20 @@ Public Class PrescriptionTests
                                                      ToolButton(d.tsBar, "{F4}")
                                                      Assert.Equal(1, d.dgReceteAlt.Rows.Count)
                                                      ToolButton(d.tsBar, "{F5}")
+                                                     Assert.Equal("2:2 uygulama", Scalar("Select group_concat(EtkiliMaddeID || ':' || Uygulama) from tblReceteAlt Where ReceteUstID=1"))
+                                                     ' With every line deleted, F4 has nothing to delete.
+                                                     ToolButton(d.tsBar, "{F4}")
+                                                     ToolButton(d.tsBar, "{F4}")
+                                                     ToolButton(d.tsBar, "{F5}")
                                                      ToolButton(d.tsBar, "{ESC}")
                                                  End Sub))
                     End Sub)
-                Using answers As New DialogAnswers(work, DialogResult.Yes, DialogResult.Yes, DialogResult.Yes)
+                Using answers As New DialogAnswers(work, DialogResult.Yes, DialogResult.Yes, DialogResult.Yes, DialogResult.Yes, DialogResult.Yes)
                     CellEvent(Forms.frmReceteRaporu.dgGecmis, "OnCellContentClick", Forms.frmReceteRaporu.cDetay, 0)
                     Assert.Equal(0, answers.Left)
                     Assert.DoesNotContain("(unexpected)", answers.Seen)
                 End Using
-                Assert.Equal("2:2 uygulama", Scalar("Select group_concat(EtkiliMaddeID || ':' || Uygulama) from tblReceteAlt Where ReceteUstID=1"))
+                Assert.Equal(0L, Scalar("Select count(*) from tblReceteAlt Where ReceteUstID=1"))
             End Sub)
     End Sub
 

@@ -97,6 +97,12 @@ Public Class SearchTests
                        Assert.Equal({Color.Red, Color.Empty, Color.Empty}, equivalents.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("cAdi").Style.ForeColor))
                        Assert.Equal({Color.Empty, Color.Empty, Color.Red}, equivalents.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.DefaultCellStyle.BackColor))
                        Assert.Equal("Ruhsatı 2013 yılında iptal edilmiştir.", equivalents.Rows(2).ErrorText)
+                       ' Sorted by name, the marks stay with their products when a product is shown again.
+                       equivalents.Sort(equivalents.Columns("cAdi"), System.ComponentModel.ListSortDirection.Descending)
+                       DoubleClick(main.dgListe, "AdiDataGridViewTextBoxColumn", 3)
+                       Assert.Equal({"Kalkan 25 EC", "Delta-Star 2.5 EC", "Deltaguard 25 EC"}, Column(equivalents, "cAdi"))
+                       Assert.Equal({Color.Empty, Color.Empty, Color.Red}, equivalents.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("cAdi").Style.ForeColor))
+                       Assert.Equal({Color.Red, Color.Empty, Color.Empty}, equivalents.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.DefaultCellStyle.BackColor))
 
                        Dim tree As TreeView = Find(Of TreeView)(details, "tvBilgi")
                        Assert.Equal({"Domates", "Elma"}, tree.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text))
@@ -191,6 +197,15 @@ Public Class SearchTests
                        DoubleClick(details.dgBitki, "cBitki", 1)
                        Assert.Equal("Domates - Mildiyö", details.lblZararli.Text)
                        Assert.Equal({"Mankoks 80 WP", "Tekmilt 80 WP"}, Column(products, "cAdi"))
+                       Assert.Equal({"phytophthora.jpg"}, pictures())
+                       Assert.False(details.pbDokuman.Visible)
+
+                       ' A crop whose products are all withdrawn shows its pictures and no document.
+                       Execute("Delete from tblIlac Where RuhsatAnaID=3")
+                       DoubleClick(details.dgBitki, "cBitki", 0)
+                       Assert.True(details.pbDokuman.Visible)
+                       DoubleClick(details.dgBitki, "cBitki", 1)
+                       Assert.Empty(Column(products, "cAdi"))
                        Assert.Equal({"phytophthora.jpg"}, pictures())
                        Assert.False(details.pbDokuman.Visible)
 

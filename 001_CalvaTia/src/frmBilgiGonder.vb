@@ -47,14 +47,14 @@ Public Class frmBilgiGonder
 
         If boolMailSent Then
             lblStatus.Text = "Mailiniz başarıyla gönderildi."
+            ' A sent mail's description and attachment are cleared, while the contact fields are
+            ' kept; after a failure they stay for another try.
+            ResetFormText()
         Else
             lblStatus.Text = "Mailiniz gönderilemedi."
         End If
 
-        ' The description and attachment are cleared whether or not sending succeeded, while
-        ' the contact fields are kept.
-        ResetFormText()
-
+        If pbAnim.Image IsNot Nothing Then pbAnim.Image.Dispose()
         pbAnim.Image = Nothing
         btnGonder.Enabled = True
 
@@ -75,15 +75,15 @@ Public Class frmBilgiGonder
         strMail += "<center><font face=""Tahoma"" size: ""8pt""> <b> CalvaTia Bilgi Gönderisidir </b></center>"
 
 
-        strMail += "<b>Adı Soyadı : </b> " & txtAdiSoyadi.Text & ""
+        strMail += "<b>Adı Soyadı : </b> " & System.Net.WebUtility.HtmlEncode(txtAdiSoyadi.Text) & ""
 
         strMail += "<br>"
 
-        strMail += "<b>Telefonu : </b> " & txtTelefon.Text & ""
+        strMail += "<b>Telefonu : </b> " & System.Net.WebUtility.HtmlEncode(txtTelefon.Text) & ""
 
         strMail += "<br>"
 
-        strMail += "<b>Mail Adresi : </b> " & txtEmail.Text & ""
+        strMail += "<b>Mail Adresi : </b> " & System.Net.WebUtility.HtmlEncode(txtEmail.Text) & ""
 
         strMail += "<br>"
 
@@ -102,7 +102,7 @@ Public Class frmBilgiGonder
 
         strMail += "<br>"
 
-        strMail += "<b>Açıklama : </b> " & txtAciklama.Text & ""
+        strMail += "<b>Açıklama : </b> " & System.Net.WebUtility.HtmlEncode(txtAciklama.Text) & ""
 
         strMail += "<br>"
 
@@ -134,7 +134,7 @@ Public Class frmBilgiGonder
 
     Private Sub llDosya_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles llDosya.LinkClicked
 
-        opFile.ShowDialog(Me)
+        If opFile.ShowDialog(Me) <> Windows.Forms.DialogResult.OK Then Exit Sub
 
         If opFile.FileName = "" Then
             Exit Sub

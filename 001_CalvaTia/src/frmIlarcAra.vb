@@ -83,19 +83,19 @@ Public Class frmIlarcAra
     Private Sub FindOrjinal()
         If Me.tblMuadil.Rows.Count = 0 Then Exit Sub
         For X As Int16 = 0 To Me.tblMuadil.Rows.Count - 1
-            ' Grid row X is assumed to show table row X. That holds straight after Fill, but
-            ' sorting a column reorders the grid rows and not the table rows.
-            If tblMuadil.Rows(X)("Orjinal") = True Then
+            ' Grid row X shows the binding source's row X, which a sorted column reorders.
+            Dim myRow As DataRow = CType(bsMuadil(X), DataRowView).Row
+            If myRow("Orjinal") = True Then
                 dgMuadil.Rows(X).Cells("cAdi").Style.ForeColor = Color.Red
                 dgMuadil.Rows(X).Cells("cAdi").ErrorText = "Orjinal İlaç. Emsal değildir."
                 dgMuadil.Rows(X).Cells("cAdi").ToolTipText = "Orjinal İlaç. Emsal değildir."
             End If
 
-            If Not IsDBNull(tblMuadil.Rows(X)("RuhsatIptal")) Then
+            If Not IsDBNull(myRow("RuhsatIptal")) Then
                 dgMuadil.Rows(X).DefaultCellStyle.BackColor = Color.Red
-                dgMuadil.Rows(X).ErrorText = tblMuadil.Rows(X)("RuhsatIptal")
-                dgMuadil.Rows(X).Cells("cAdi").ErrorText = tblMuadil.Rows(X)("RuhsatIptal")
-                dgMuadil.Rows(X).Cells("cAdi").ToolTipText = tblMuadil.Rows(X)("RuhsatIptal")
+                dgMuadil.Rows(X).ErrorText = myRow("RuhsatIptal")
+                dgMuadil.Rows(X).Cells("cAdi").ErrorText = myRow("RuhsatIptal")
+                dgMuadil.Rows(X).Cells("cAdi").ToolTipText = myRow("RuhsatIptal")
             End If
 
         Next
@@ -112,9 +112,9 @@ Public Class frmIlarcAra
         Me.lblSolIlac.Text = lblIlacAdi.Text
 
         If Not Me.bsMuadil.Position = -1 Then
-            ' bsMuadil.Position is used directly as a tblMuadil row index, so it relies on the
-            ' same row order. A Position of -1 (no rows) leaves cYasak as it was.
-            If Not IsDBNull(tblMuadil.Rows(Me.bsMuadil.Position)("Yasak")) Then
+            ' The current row of bsMuadil, in the grid's order. A Position of -1 (no rows) leaves
+            ' cYasak as it was.
+            If Not IsDBNull(CType(Me.bsMuadil.Current, DataRowView)("Yasak")) Then
                 Me.cYasak.Visible = True
             Else
                 Me.cYasak.Visible = False

@@ -90,7 +90,7 @@ Public Class frmIletisim
         Cursor.Current = Cursors.WaitCursor
 
         My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\CalvaTia", "AdiSoyadi", txtAdiSoyadi.Text)
-        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\CalvaTia", "Sifre", txtSifre.Text)
+        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\CalvaTia", "Sifre", ProtectPassword(txtSifre.Text))
         My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\CalvaTia", "FirmaAdi", txtFirmaAdi.Text)
         My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\CalvaTia", "BelgeNo", txtBelgeNo.Text)
         My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\CalvaTia", "Telefon", txtTelefon.Text)
@@ -111,6 +111,7 @@ Public Class frmIletisim
         Dim sw As New Service1
         If sw.isuserexist(txtemail.Text) > 0 Then
             tcIletisim.SelectedIndex = 1
+            Cursor.Current = Cursors.Default
             MessageBox.Show("Bu mail adresi ile daha önce kayıt yapılmıştır. Eğer bu mail adresi size aitse şifrenizi girerek oturum açınız. Size ait değilse başka bir mail adresi kullanınız.", "Üye Girişi", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Sub
         End If
@@ -145,7 +146,7 @@ Public Class frmIletisim
         Me.txtemail.Text = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\CalvaTia", "Email", "").ToString()
         Me.txtemail2.Text = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\CalvaTia", "Email", "").ToString()
         Me.txtOemail.Text = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\CalvaTia", "Email", "").ToString()
-        Me.txtSifre.Text = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\CalvaTia", "Sifre", "").ToString()
+        Me.txtSifre.Text = UnprotectPassword(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\CalvaTia", "Sifre", "").ToString())
 
         myAdapter.SelectCommand.CommandText = "Select IlID,Il from tblIl"
         If myDataset.Tables.Contains("tblIl") Then myDataset.Tables("tblIl").Clear()
@@ -228,7 +229,7 @@ Public Class frmIletisim
             MessageBox.Show("Hatalı kullanıcı adı veya şifre girdiniz. Lütfen tekrar deneyiniz.", "Hatalı Kullanıcı", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         Else
             My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\CalvaTia", "AdiSoyadi", dt.Rows(0).Item("AdıSoyadı").ToString())
-            My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\CalvaTia", "Sifre", dt.Rows(0).Item("Şifre").ToString())
+            My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\CalvaTia", "Sifre", ProtectPassword(dt.Rows(0).Item("Şifre").ToString()))
             My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\CalvaTia", "FirmaAdi", dt.Rows(0).Item("FirmaAdı").ToString())
             My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\CalvaTia", "BelgeNo", "")
             My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\CalvaTia", "Telefon", dt.Rows(0).Item("Telefon").ToString())

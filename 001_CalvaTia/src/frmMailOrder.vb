@@ -39,12 +39,12 @@ Public Class frmMailOrder
 
     Private Function PrepareMail() As String
         Dim strMail As String = "<html><body><font face=""Tahoma""><center><b> CalvaTia Lisans Siparişidir </b></center>"
-        strMail += "<b>Adı Soyadı : </b> " & Saved("AdiSoyadi") & "<br>"
-        strMail += "<b>Kurum/Firma : </b> " & Saved("FirmaAdi") & "<br>"
-        strMail += "<b>Cep Telefonu : </b> " & Saved("Cep") & "<br>"
-        strMail += "<b>Telefonu : </b> " & Saved("Telefon") & "<br>"
-        strMail += "<b>Adres : </b> " & Saved("Adres") & "<br>"
-        strMail += "<b>Mail Adresi : </b> " & Saved("Email") & "<br>"
+        strMail += "<b>Adı Soyadı : </b> " & System.Net.WebUtility.HtmlEncode(Saved("AdiSoyadi")) & "<br>"
+        strMail += "<b>Kurum/Firma : </b> " & System.Net.WebUtility.HtmlEncode(Saved("FirmaAdi")) & "<br>"
+        strMail += "<b>Cep Telefonu : </b> " & System.Net.WebUtility.HtmlEncode(Saved("Cep")) & "<br>"
+        strMail += "<b>Telefonu : </b> " & System.Net.WebUtility.HtmlEncode(Saved("Telefon")) & "<br>"
+        strMail += "<b>Adres : </b> " & System.Net.WebUtility.HtmlEncode(Saved("Adres")) & "<br>"
+        strMail += "<b>Mail Adresi : </b> " & System.Net.WebUtility.HtmlEncode(Saved("Email")) & "<br>"
         strMail += "<b>Seri Numarası : </b> " & SerialNumber() & "<br>"
         strMail += "<b>Version : </b> " & My.Application.Info.Version.ToString & "<br>"
         strMail += "</font></body></html>"

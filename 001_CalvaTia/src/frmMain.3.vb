@@ -77,11 +77,13 @@ Partial Public Class frmMain
 #End Region
 
     Private Sub dgListe_CellMouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dgListe.CellMouseDoubleClick
+        If dgListe.CurrentRow Is Nothing Then Exit Sub
         Me.txtIlacAdi.Focus()
         frmIlarcAra.FindMedicine(dgListe("cIlacID", dgListe.CurrentRow.Index).Value)
     End Sub
 
     Private Sub dgZararli_CellMouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dgZararli.CellMouseDoubleClick
+        If dgZararli.CurrentRow Is Nothing Then Exit Sub
         Me.txtZararli.Focus()
         frmZararliAra.FindZararli(dgZararli("cHastalik", dgZararli.CurrentRow.Index).Value, dgZararli("cBitki", dgZararli.CurrentRow.Index).Value)
     End Sub

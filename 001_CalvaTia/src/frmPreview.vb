@@ -5,7 +5,11 @@ Public Class frmPreview
     ''' </summary>
     Friend Sub PrintPreview(ByVal Bitki As String, ByVal Hastalik As String, ByVal Resim As String)
         Me.lblBilgi.Text = Bitki & " - " & Hastalik
-        If IO.File.Exists(Resim) Then Me.pbResim.Image = Image.FromFile(Resim)
+        If IO.File.Exists(Resim) Then
+            ' The picture shown before is released with its file.
+            If Me.pbResim.Image IsNot Nothing Then Me.pbResim.Image.Dispose()
+            Me.pbResim.Image = Image.FromFile(Resim)
+        End If
     End Sub
 
     ''' <summary>

@@ -108,7 +108,7 @@ Public Class frmRecete
             '19 mart 2013
             Dim adptUretici As New SqlCeDataAdapter("", sConBag)
             Dim bldUretici As SqlCeCommandBuilder
-            adptUretici.SelectCommand.CommandText = "Select UreticiNo,UreticiNo,KimlikNo,AdiSoyadi from tblUretici Where UreticiNO=0"
+            adptUretici.SelectCommand.CommandText = "Select UreticiNo,KimlikNo,AdiSoyadi from tblUretici Where UreticiNO=0"
             adptUretici.Fill(dst, "tblUretici")
             bldUretici = New SqlCeCommandBuilder(adptUretici)
             adptUretici.InsertCommand = bldUretici.GetInsertCommand

@@ -26,7 +26,8 @@ Public Class frmReceteDetay
                 Me.Close()
 
             Case Keys.F4
-                If tblRecete.Rows.Count = 0 Then Exit Sub
+                ' Lines already marked deleted are not counted: they are no longer in bsRecete.
+                If bsRecete.Count = 0 Then Exit Sub
                 If MsgBox("Bu kayıdı silmek istediğinize emin misiniz?", MsgBoxStyle.YesNo + MsgBoxStyle.Information, "Silme Onay") = MsgBoxResult.No Then Exit Sub
                 ' Removing the current row only marks the bound row deleted; the database row goes
                 ' on the next F5 save.
@@ -83,6 +84,7 @@ Public Class frmReceteDetay
             lblIlce.Text = ""
             lblAraziMiktari.Text = ""
         End If
+        dr.Close()
 
         tblRecete.Clear()
 

@@ -27,6 +27,7 @@ Public Class frmReceteRaporu
                 Dim obj As New SqlCeCommand("Delete from tblReceteAlt Where ReceteUstID =@ReceteUstID", sConBag)
                 obj.Parameters.AddWithValue("@ReceteUstID", dgGecmis("cReceteUstID", dgGecmis.CurrentRow.Index).Value)
                 obj.ExecuteNonQuery()
+                obj.Dispose()
                 bsGecmis.RemoveCurrent()
                 myAdapter.Update(tblGecmis)
             Case Keys.F5
@@ -141,7 +142,8 @@ Public Class frmReceteRaporu
         myAdapter.Fill(tblIlce)
         cbIlce.SelectedIndex = -1
         'Artık kayıtlı olmayan üreticiler ait olduğu tüm raporu siliniyor.
-        Dim obj As New SqlCeCommand("Delete from tblReceteUst Where  UreticiNo not in (Select UreticiNo from tblUretici)", sConBag)
+        ' The lines of those prescriptions go first, then the prescriptions.
+        Dim obj As New SqlCeCommand("Delete from tblReceteAlt Where ReceteUstID in (Select ReceteUstID from tblReceteUst Where UreticiNo not in (Select UreticiNo from tblUretici))", sConBag)
         obj.ExecuteNonQuery()
         obj.CommandText = "Delete from tblReceteUst Where  UreticiNo not in (Select UreticiNo from tblUretici)"
         obj.ExecuteNonQuery()

@@ -48,13 +48,14 @@ Public Class frmSendMail
         ' attachment path comes from txtAttach.Tag, not its Text.
         If SendMail(PrepareMail(), txtAttach.Tag, "mail.feedback-service.example", IIf(txtEmail.Text.Length = 0, "webmaster@feedback-service.example", txtEmail.Text), "destek@feedback-service.example", "", "CalvaTia Eleştri") Then
             lblStatus.Text = "Mailiniz başarıyla gönderildi."
+            ' Runs after a sent mail. Comments and attachment are cleared, while name, phone and
+            ' e-mail stay for the next message; after a failure all stay for another try.
+            ResetFormText()
         Else
             lblStatus.Text = "Mailiniz gönderilemedi."
         End If
 
-        ' Runs after both success and failure. Comments and attachment are cleared, while name,
-        ' phone and e-mail stay for the next message.
-        ResetFormText()
+        If pbAnim.Image IsNot Nothing Then pbAnim.Image.Dispose()
         pbAnim.Image = Nothing
         btnGonder.Enabled = True
 
@@ -75,11 +76,11 @@ Public Class frmSendMail
         strMail_Content = strMail_Content & "</head>"
         strMail_Content = strMail_Content & "<body >"
         strMail_Content = strMail_Content & "<center><font face=""Tahoma"" size: ""8pt""> <b> CalvaTia Eleştri Gönderisidir </b></center>"
-        strMail_Content = strMail_Content & "<b>Adı Soyadı : </b> " & txtAdiSoyadi.Text
+        strMail_Content = strMail_Content & "<b>Adı Soyadı : </b> " & System.Net.WebUtility.HtmlEncode(txtAdiSoyadi.Text)
         strMail_Content = strMail_Content & "<br>"
-        strMail_Content = strMail_Content & "<b>Telefonu : </b> " & txtTelefon.Text
+        strMail_Content = strMail_Content & "<b>Telefonu : </b> " & System.Net.WebUtility.HtmlEncode(txtTelefon.Text)
         strMail_Content = strMail_Content & "<br>"
-        strMail_Content = strMail_Content & "<b>Mail Adresi : </b> " & txtEmail.Text
+        strMail_Content = strMail_Content & "<b>Mail Adresi : </b> " & System.Net.WebUtility.HtmlEncode(txtEmail.Text)
         strMail_Content = strMail_Content & "<br>"
         strMail_Content = strMail_Content & "<b>Lisans Başlangıç: </b> " & CDate(decDateFormat(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\CalvaTia", "SD", "0"), True))
         strMail_Content = strMail_Content & "<br>"
@@ -89,7 +90,7 @@ Public Class frmSendMail
         strMail_Content = strMail_Content & "<br>"
         strMail_Content = strMail_Content & "<b>Version         : </b> " & My.Application.Info.Version.Major.ToString & "." & My.Application.Info.Version.Minor.ToString & "." & My.Application.Info.Version.Revision.ToString
         strMail_Content = strMail_Content & "<br>"
-        strMail_Content = strMail_Content & "<b>Açıklama : </b> " & txtAciklama.Text
+        strMail_Content = strMail_Content & "<b>Açıklama : </b> " & System.Net.WebUtility.HtmlEncode(txtAciklama.Text)
         strMail_Content = strMail_Content & "<br>"
 
 
@@ -124,7 +125,7 @@ Public Class frmSendMail
 
     Private Sub llDosya_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles llDosya.LinkClicked
 
-        opFile.ShowDialog(Me)
+        If opFile.ShowDialog(Me) <> Windows.Forms.DialogResult.OK Then Exit Sub
 
         If opFile.FileName = "" Then Exit Sub
 

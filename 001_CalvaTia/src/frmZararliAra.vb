@@ -35,10 +35,9 @@ Public Class frmZararliAra
             GlobalZararli = Hastalik
             FindZararliBilgi(Hastalik, Bitki)
 
-            ' With no matching products, bsIlac.Position is -1 and this indexer throws. The Catch
-            ' below then shows the message, and the pictures and row marks are left from the
-            ' previous search.
-            strImage = IO.Path.Combine(My.Application.Info.DirectoryPath, "Documents", tblIlac.Rows(bsIlac.Position)("Dokuman").ToString)
+            ' The current product's document; with no matching products there is none, and the
+            ' icon is hidden.
+            strImage = IO.Path.Combine(My.Application.Info.DirectoryPath, "Documents", If(bsIlac.Current Is Nothing, "", CType(bsIlac.Current, DataRowView)("Dokuman").ToString))
             If strImage.Length > 0 Then
                 ' An empty Dokuman leaves only the folder path, and File.Exists is false for a
                 ' folder, so the icon stays hidden.
@@ -73,8 +72,8 @@ Public Class frmZararliAra
                 InsertImageTOData(myReader("Resim").ToString)
             End While
             myReader.Close()
-            ' Runs after the grid has been refilled. It pairs table row i with grid row i, so it
-            ' assumes the grid still shows rows in table order.
+            ' Runs after the grid has been refilled. Grid row i shows bsIlac's row i, in the order
+            ' of a sorted column.
             FindOrjinal()
             System.Windows.Forms.Cursor.Current = Cursors.Default
         Catch ex As Exception
@@ -88,18 +87,19 @@ Public Class frmZararliAra
 
         If tblIlac.Rows.Count = 0 Then Exit Sub
         For i = 0 To tblIlac.Rows.Count - 1
-            If tblIlac.Rows(i)("Orjinal") = True Then
+            Dim myRow As DataRow = CType(bsIlac(i), DataRowView).Row
+            If myRow("Orjinal") = True Then
                 dgMuadil.Rows(i).Cells("cAdi").Style.ForeColor = Color.Red
                 dgMuadil.Rows(i).Cells("cAdi").ErrorText = "Orjinal İlaç. Emsal değildir."
                 dgMuadil.Rows(i).Cells("cAdi").ToolTipText = "Orjinal İlaç. Emsal değildir."
             End If
             ' A non-null RuhsatIptal holds the reason text. The whole row turns red and the text
             ' appears as the row error and the name tooltip.
-            If Not IsDBNull(tblIlac.Rows(i)("RuhsatIptal")) Then
+            If Not IsDBNull(myRow("RuhsatIptal")) Then
                 dgMuadil.Rows(i).DefaultCellStyle.BackColor = Color.Red
-                dgMuadil.Rows(i).ErrorText = CStr(tblIlac.Rows(i)("RuhsatIptal"))
-                dgMuadil.Rows(i).Cells("cAdi").ErrorText = CStr(tblIlac.Rows(i)("RuhsatIptal"))
-                dgMuadil.Rows(i).Cells("cAdi").ToolTipText = CStr(tblIlac.Rows(i)("RuhsatIptal"))
+                dgMuadil.Rows(i).ErrorText = CStr(myRow("RuhsatIptal"))
+                dgMuadil.Rows(i).Cells("cAdi").ErrorText = CStr(myRow("RuhsatIptal"))
+                dgMuadil.Rows(i).Cells("cAdi").ToolTipText = CStr(myRow("RuhsatIptal"))
             End If
 
         Next

@@ -104,7 +104,7 @@ Module mdlBindControlsToAdress
         nu = CType(sender, NumericUpDown)
         nu.BackColor = myColor
         If nu.CanSelect Then
-            nu.Select(0, nu.Value.ToString.Length)
+            nu.Select(0, nu.Text.Length)
         End If
     End Sub
 

@@ -11,7 +11,7 @@ Public Class SqlCeCommandBuilder
     End Sub
 
     ''' <summary>
-    ''' The select's table, its columns as the select names them (each base column once), and
+    ''' The select's table, its columns as the select names them, and
     ''' which of them form the primary key.
     ''' </summary>
     Private Function ReadSchema(ByRef table As String, ByVal keys As List(Of String)) As List(Of KeyValuePair(Of String, String))
@@ -32,7 +32,7 @@ Public Class SqlCeCommandBuilder
             Using reader As SqlCeDataReader = sel.ExecuteReader(CommandBehavior.SchemaOnly)
                 For i As Integer = 0 To reader.FieldCount - 1
                     Dim name As String = reader.GetName(i)
-                    If tableColumns.ContainsKey(name) AndAlso Not columns.Exists(Function(c) c.Key.Equals(name, StringComparison.OrdinalIgnoreCase)) Then
+                    If tableColumns.ContainsKey(name) Then
                         columns.Add(New KeyValuePair(Of String, String)(name, name))
                         If tableColumns(name) Then keys.Add(name)
                     End If
