@@ -140,27 +140,26 @@ Public Class UpdateTests
         RunUpdater(Function() Shows("^Cs JalveRio .*ncelleme$"))
     End Sub
 
+    Private Sub ExecuteIn(ByVal database As String, ByVal ParamArray statements() As String)
+        Using con As New SqlCeConnection("Data Source = '" & database & "';")
+            con.Open()
+            For Each sql As String In statements
+                Call New SqlCeCommand(sql, con).ExecuteNonQuery()
+            Next
+        End Using
+    End Sub
+
     ''' <summary>
     ''' A grower with a prescription in the user's database, and a newer 003Database.dat made by
     ''' the statements.
     ''' </summary>
     Private Sub AddRecordsAndNewerDatabase(ByVal ParamArray newer() As String)
-        Using con As New SqlCeConnection("Data Source = '" & DatabaseFile & "';")
-            con.Open()
-            For Each sql As String In {"INSERT INTO tblUretici VALUES (7, 'Hatice Kaya', '34567890123', 'Osman', 'Kozan')",
-                                       "INSERT INTO tblReceteUst (ReceteUstID, Tarih, UreticiNo, IlceID, MahalleKoy, Bitki, Hastalik, AraziMiktari) VALUES (4, '2026-12-01 10:00:00', 7, 103, 'Gedikli', 'Elma', 'Yaprak biti', '12')",
-                                       "INSERT INTO tblReceteAlt (ReceteAltID, ReceteUstID, EtkiliMaddeID, MaddeMiktari, FormulasyonID, KullanimDozu, Hasat) VALUES (9, 4, 2, '350 g/l', 2, '20 ml/100 l su', '14 gün')"}
-                Call New SqlCeCommand(sql, con).ExecuteNonQuery()
-            Next
-        End Using
-        Dim file As String = Path.Combine(mProgram, "Updates/003Database.dat")
-        IO.File.Copy(Path.Combine(Folder, "Data/Database.sample"), file)
-        Using con As New SqlCeConnection("Data Source = '" & file & "';")
-            con.Open()
-            For Each sql As String In newer
-                Call New SqlCeCommand(sql, con).ExecuteNonQuery()
-            Next
-        End Using
+        ExecuteIn(DatabaseFile, "INSERT INTO tblUretici VALUES (7, 'Hatice Kaya', '34567890123', 'Osman', 'Kozan')",
+                  "INSERT INTO tblReceteUst (ReceteUstID, Tarih, UreticiNo, IlceID, MahalleKoy, Bitki, Hastalik, AraziMiktari) VALUES (4, '2026-12-01 10:00:00', 7, 103, 'Gedikli', 'Elma', 'Yaprak biti', '12')",
+                  "INSERT INTO tblReceteAlt (ReceteAltID, ReceteUstID, EtkiliMaddeID, MaddeMiktari, FormulasyonID, KullanimDozu, Hasat) VALUES (9, 4, 2, '350 g/l', 2, '20 ml/100 l su', '14 gün')")
+        Dim newerFile As String = Path.Combine(mProgram, "Updates/003Database.dat")
+        File.Copy(Path.Combine(Folder, "Data/Database.sample"), newerFile)
+        ExecuteIn(newerFile, newer)
     End Sub
 
     <Fact>
