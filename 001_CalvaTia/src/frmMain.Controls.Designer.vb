@@ -1,6 +1,65 @@
 Partial Class frmMain
     Inherits System.Windows.Forms.Form
 
+    Friend WithEvents tsMain As System.Windows.Forms.ToolStrip
+    Friend WithEvents pnMain As System.Windows.Forms.Panel
+    Friend WithEvents tblIlac As System.Data.DataTable
+    Friend WithEvents tblZararli As System.Data.DataTable
+    Friend WithEvents DataColumn1 As System.Data.DataColumn
+    Friend WithEvents DataColumn2 As System.Data.DataColumn
+    Friend WithEvents tblBitki As System.Data.DataTable
+    Friend WithEvents tblFirma As System.Data.DataTable
+    Friend WithEvents tblGrubu As System.Data.DataTable
+    Friend WithEvents DataColumn3 As System.Data.DataColumn
+    Friend WithEvents DataColumn4 As System.Data.DataColumn
+    Friend WithEvents DataColumn5 As System.Data.DataColumn
+    Friend WithEvents tpIlac As System.Windows.Forms.TabPage
+    Friend WithEvents tpZararli As System.Windows.Forms.TabPage
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents dgListe As System.Windows.Forms.DataGridView
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Private WithEvents ilImage As System.Windows.Forms.ImageList
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents cbGrubu2 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents txtZararli As System.Windows.Forms.TextBox
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents btnAktifMadde2 As System.Windows.Forms.Button
+    Friend WithEvents txtAktifMadde2 As System.Windows.Forms.TextBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents DataColumn6 As System.Data.DataColumn
+    Friend WithEvents btnLatince As System.Windows.Forms.Button
+    Friend WithEvents txtLatince As System.Windows.Forms.TextBox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents DataColumn7 As System.Data.DataColumn
+    Friend WithEvents DataColumn8 As System.Data.DataColumn
+    Private WithEvents tmrInitalize As System.Windows.Forms.Timer
+    Friend WithEvents msMenu As System.Windows.Forms.MenuStrip
+    Friend WithEvents ssMain As System.Windows.Forms.StatusStrip
+    Private WithEvents DosyaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents PencerelerToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents YardımToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents LisansNumarasıKayıdıToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents CalvaTia2009HakkındaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents İlaçBilgisindenAraToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents ZararlıBilgisindenAraToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents tsbGorusler As System.Windows.Forms.ToolStripButton
+    Private WithEvents tsbHakkinda As System.Windows.Forms.ToolStripButton
+    Private WithEvents GörüşVeÖnerilerinizToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents ReçeteYazdırToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents ToolStripButton1 As System.Windows.Forms.ToolStripButton
+    Private WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Private WithEvents ProgramdanÇıkışToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents bsIlac As System.Windows.Forms.BindingSource
+    Private WithEvents tsbBilgiGonder As System.Windows.Forms.ToolStripButton
+    Private WithEvents ToolStripButton2 As System.Windows.Forms.ToolStripButton
+    Private WithEvents tsmResimveBilgi As System.Windows.Forms.ToolStripMenuItem
     Private WithEvents tsmCheckUpdates As System.Windows.Forms.ToolStripMenuItem
     Private WithEvents tssVersion As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents DataColumn9 As System.Data.DataColumn
