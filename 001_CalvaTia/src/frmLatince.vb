@@ -2,18 +2,18 @@ Imports System.Data.SqlServerCe
 Public Class frmLatince
     Dim myAdapter As New SqlCeDataAdapter("Select Upper(Latince) as Latince from tblRuhsat Group by Latince Order by Latince", sConBag)
     Dim blnLoadMode As Boolean = True
-    Private Sub frmEtkiliMaddeler_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub frmLatince_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         txtLatince.Focus()
     End Sub
     Private Sub frmLatince_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.Escape Then Close()
     End Sub
-    Private Sub frmEtkiliMaddeler_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmLatince_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         tblLatince.Clear()
         myAdapter.Fill(tblLatince)
         blnLoadMode = False
     End Sub
-    Private Sub txtAktifMadde_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtLatince.TextChanged
+    Private Sub txtLatince_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtLatince.TextChanged
         FindLatince()
     End Sub
     Private Sub FindLatince()
