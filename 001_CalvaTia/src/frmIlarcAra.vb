@@ -69,7 +69,7 @@ Public Class frmIlarcAra
             Cursor.Current = Cursors.Default
 
         Catch ex As Exception
-            ' The reset at 721 is skipped when an exception is thrown.
+            ' The reset in the Try is skipped when an exception is thrown.
             Cursor.Current = Cursors.Default
             MsgBox(ex.Message)
         End Try
@@ -142,7 +142,7 @@ Public Class frmIlarcAra
         If dsIlac.Tables("tblBitki").Rows.Count > 0 Then
             Cursor.Current = Cursors.WaitCursor
 
-            ' There is one step per crop, and 847 adds one per crop. So Value reaches Maximum
+            ' There is one step per crop, and the loop adds one per crop. So Value reaches Maximum
             ' exactly, e.g. 4 crops give steps 1 to 4.
             Me.pbBar.Maximum = dsIlac.Tables("tblBitki").Rows.Count
 
@@ -178,7 +178,8 @@ Public Class frmIlarcAra
                         ' masks uppercase. "Abc" becomes "A**" here and "*bc" at the [A-Z] masks.
                         If LicenceStatus.Expired Then szRef = System.Text.RegularExpressions.Regex.Replace(szRef, "[a-z]", "*")
                         yeni = ana.Nodes.Add(szRef)
-                        ' Resim may be DBNull. 916 checks for that before building the image path.
+                        ' Resim may be DBNull. tvBilgi_NodeMouseDoubleClick checks for that before
+                        ' building the image path.
                         yeni.Tag = dsIlac.Tables("tblZararli").Rows(i1)("Resim")
                         yeni.ForeColor = Color.Red
                         yeni.ImageKey = "Zararli"
@@ -282,7 +283,7 @@ Public Class frmIlarcAra
         If tblMuadil.Rows.Count = 0 Then Exit Sub
         Dim sz As String
         ' Masking rewrites the table values themselves. The grid and the cEtkiliMadde value read
-        ' at 930 both get the masked text.
+        ' in dgMuadil_CellContentClick both get the masked text.
         For X As Integer = 0 To tblMuadil.Rows.Count - 1
             sz = tblMuadil.Rows(X)("Adi").ToString
             tblMuadil.Rows(X)("Adi") = System.Text.RegularExpressions.Regex.Replace(sz, "[a-z]", "*")

@@ -12,9 +12,8 @@ Partial Public Class frmMain
 #Region "Form et Yükleme ve Yapılan İşlemler"
 
     Private Sub frmMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' Style 36 is Yes/No buttons plus the question icon. Answering No cancels the close and
-        ' keeps the form open.
-        If MsgBox("Programdan çıkmak istediğinize emin misiniz?", 36, "CalvaTia © 2013") = MsgBoxResult.No Then
+        ' Answering No cancels the close and keeps the form open.
+        If MsgBox("Programdan çıkmak istediğinize emin misiniz?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "CalvaTia © 2013") = MsgBoxResult.No Then
             e.Cancel = True
             Exit Sub
         End If
